@@ -43,7 +43,7 @@ Public Class frmAztecsIntro
         Elsa.BackColor = Color.Transparent
 
         MathBoard = New frmAztecs
-        MathBoard.MyMathType = eMathType.Addition
+        MathBoard.MyMathType = MathType.Addition
         Me.Cursor = MainCursor
         For Each MyControl As Control In Me.Controls
             MyControl.Cursor = MainCursor

@@ -7,7 +7,7 @@ Imports System.Runtime.InteropServices
 ''' runs.
 ''' </summary>
 Module modCursor
-    Private Declare Function LoadCursorFromFile Lib "user32" Alias "LoadCursorFromFileA" (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VBByRefStr)> ByVal lpFileName As String) As Long
+    Private Declare Function LoadCursorFromFile Lib "user32" Alias "LoadCursorFromFileA" (ByVal lpFileName As String) As Long
     Private Declare Function SetSystemCursor Lib "user32" (ByVal hcur As Long, ByVal id As Long) As Long
     Private Declare Function GetCursor Lib "user32" () As Long
     Private Declare Function CopyIcon Lib "user32" (ByVal hcur As Long) As Long

@@ -54,6 +54,10 @@ Module modPublic
         Geometry = 5
         Algebra = 6
     End Enum
+
+    Public Enum MathSubject
+        Aztecs
+    End Enum
 #End Region
 
 #Region "Public Variables"
