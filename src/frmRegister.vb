@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 
 Public Class frmRegister
-    Dim MyConn As New SqlConnection("Data Source=tcp:db.example;Initial Catalog=<database>;User ID=<user>;Password=<password>;Integrated Security=False;")
+    Dim MyConn As New SqlConnection(My.Settings.RegistrationConnectionString)
 
 
     ''' <summary>

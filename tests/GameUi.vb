@@ -19,6 +19,27 @@ Friend Module GameUi
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Runs the action and answers every message box it shows with its default button; returns
+    ''' the messages in the order shown.
+    ''' </summary>
+    Friend Function MessagesShownBy(ByVal action As Action) As List(Of String)
+        Dim messages As New List(Of String)
+        Dim answerer As New Timer With {.Interval = 50}
+        AddHandler answerer.Tick, Sub()
+                                      For Each openForm As Form In New ArrayList(Application.OpenForms)
+                                          If openForm.GetType().Name = "MessageBoxForm" Then
+                                              messages.Add(CStr(openForm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(openForm)))
+                                              openForm.Close()
+                                          End If
+                                      Next
+                                  End Sub
+        answerer.Start()
+        action()
+        answerer.Dispose()
+        Return messages
+    End Function
+
     Friend Function IsOpen(ByVal formType As Type) As Boolean
         For Each openForm As Form In Application.OpenForms
             If openForm.GetType() Is formType AndAlso openForm.Visible Then Return True

@@ -106,6 +106,15 @@ Namespace My
             End Get
         End Property
         
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=tcp:db.example;Initial Catalog=<database>;User ID=<user>;Password=<password>;Integrated Security=False;")>  _
+        Public ReadOnly Property RegistrationConnectionString() As String
+            Get
+                Return CType(Me("RegistrationConnectionString"),String)
+            End Get
+        End Property
+        
         Private Sub MySettings_PropertyChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs) Handles Me.PropertyChanged
 
         End Sub
