@@ -189,7 +189,7 @@ Public Class frmAztecs
                 EndAmbience1()
                 If MuteAll = False Then SoundEffect2(System.Environment.CurrentDirectory & "\Assets\Sound\InTemple.mp3", -1250)
             Case Else
-                Me.BackgroundImage = New Bitmap(System.Environment.CurrentDirectory & "\Assets\Images\FadeToBlack\Black_100.png")
+                Me.BackgroundImage = New Bitmap(System.Environment.CurrentDirectory & "/Assets/Images/FadeToBlack/Black_100.png")
 
         End Select
     End Sub
@@ -287,7 +287,7 @@ Public Class frmAztecs
             Fader.BringToFront()
             Fader.Dock = DockStyle.Fill
             Fader.BackgroundImageLayout = ImageLayout.Tile
-            Fader.BackgroundImage = New Bitmap(System.Environment.CurrentDirectory & "\Assets\Images\FadeToBlack\Black_" & FadeTracker & ".png")
+            Fader.BackgroundImage = New Bitmap(System.Environment.CurrentDirectory & "/Assets/Images/FadeToBlack/Black_" & FadeTracker & ".png")
             Fader.Visible = True
             FadeTracker += 5
         End If
@@ -358,7 +358,7 @@ Public Class frmAztecs
                 Fader.BringToFront()
                 Fader.Dock = DockStyle.Fill
                 Fader.BackgroundImageLayout = ImageLayout.Tile
-                Fader.BackgroundImage = New Bitmap(System.Environment.CurrentDirectory & "\Assets\Images\FadeToBlack\Black_" & FadeTracker & ".png")
+                Fader.BackgroundImage = New Bitmap(System.Environment.CurrentDirectory & "/Assets/Images/FadeToBlack/Black_" & FadeTracker & ".png")
                 Fader.Visible = True
                 FadeTracker -= 5
 
@@ -560,6 +560,7 @@ Public Class frmAztecs
                                 Case 2
                                     Me.Value3.Visible = False
                                 Case 3
+                                    Me.Value3.Visible = True
                                     Me.Value3.Text = RandomNumber(Me.HighRange, Me.LowRange)
                                 Case 4
                             End Select
@@ -572,6 +573,7 @@ Public Class frmAztecs
                                 Case 2
                                     Me.Value3.Visible = False
                                 Case 3
+                                    Me.Value3.Visible = True
                                     Me.Value3.Text = RandomNumber(Me.HighRange, Me.LowRange)
                                 Case 4
                             End Select
@@ -584,6 +586,7 @@ Public Class frmAztecs
                                 Case 2
                                     Me.Value3.Visible = False
                                 Case 3
+                                    Me.Value3.Visible = True
                                     Me.Value3.Text = RandomNumber(Me.HighRange, Me.LowRange)
                                 Case 4
                             End Select
@@ -596,6 +599,7 @@ Public Class frmAztecs
                                 Case 2
                                     Me.Value3.Visible = False
                                 Case 3
+                                    Me.Value3.Visible = True
                                     Me.Value3.Text = RandomNumber(Me.HighRange, Me.LowRange)
                                 Case 4
                             End Select

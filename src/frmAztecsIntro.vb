@@ -416,32 +416,32 @@ Public Class frmAztecsIntro
         Invalidate(True)
         Select Case FrameStep
             Case 1
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_1.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_1.jpg")
             Case 2
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_2.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_2.jpg")
             Case 3
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_3.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_3.jpg")
             Case 4
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_4.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_4.jpg")
             Case 5
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_5.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_5.jpg")
             Case 6
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_6.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_6.jpg")
             Case 7
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_7.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_7.jpg")
             Case 8
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_8.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_8.jpg")
             Case 9
                 ' From here on only the even-numbered fade frames are used.
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_10.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_10.jpg")
             Case 10
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_12.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_12.jpg")
             Case 11
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_14.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_14.jpg")
             Case 12
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_16.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_16.jpg")
             Case 13
-                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\IntroFade\IntroFadeIn_18.jpg")
+                BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_18.jpg")
             Case 14
                 ' The last frame comes from the resources and stops the timer, so FrameStep never
                 ' goes past 15.

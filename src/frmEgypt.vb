@@ -214,7 +214,7 @@ Public Class frmEgypt
                 End If
             Case Else
 
-                Dim Fade As New Bitmap(Environment.CurrentDirectory & "\Assets\Images\FadeToBlack\Black_100.png")
+                Dim Fade As New Bitmap(Environment.CurrentDirectory & "/Assets/Images/FadeToBlack/Black_100.png")
                 Me.BackgroundImage = Fade
 
         End Select
@@ -304,7 +304,7 @@ Public Class frmEgypt
             Me.Fader.BringToFront()
             Me.Fader.Dock = DockStyle.Fill
             Me.Fader.BackgroundImageLayout = ImageLayout.Tile
-            Me.Fader.BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\FadeToBlack\Black_" & Me.FadeTracker & ".png")
+            Me.Fader.BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/FadeToBlack/Black_" & Me.FadeTracker & ".png")
             Me.Fader.Visible = True
             Me.FadeTracker = Me.FadeTracker + 5
         End If
@@ -372,7 +372,7 @@ Public Class frmEgypt
                 Me.Fader.BringToFront()
                 Me.Fader.Dock = DockStyle.Fill
                 Me.Fader.BackgroundImageLayout = ImageLayout.Tile
-                Me.Fader.BackgroundImage = New Bitmap(Environment.CurrentDirectory & "\Assets\Images\FadeToBlack\Black_" & Me.FadeTracker & ".png")
+                Me.Fader.BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/FadeToBlack/Black_" & Me.FadeTracker & ".png")
                 Me.Fader.Visible = True
                 Me.FadeTracker = Me.FadeTracker - 5
             End If

@@ -34,7 +34,7 @@ Public Class frmModeMenu
 
         TimeStart = Date.Now
 
-        frmTravel.GoingToAztec()
+        frmChapterMenu.Show()
 
         FlushMemory()
 

@@ -84,9 +84,13 @@ Public Class frmResults
         Call EndAmbience0()
         Call EndAmbience1()
 
-        ' The leading backslash makes this resolve from the root of the current drive.
+        ' SaveToFile has replaced FullPath with the report's full path.
         If System.IO.File.Exists(FullPath) = True Then
-            System.Diagnostics.Process.Start(FullPath)
+            Try
+                System.Diagnostics.Process.Start(FullPath)
+            Catch ex As System.ComponentModel.Win32Exception
+                ' No viewer could be started; the report stays in Documents\LorlaLor.
+            End Try
         End If
 
         frmModeMenu.Show()

@@ -40,6 +40,34 @@ Friend Module GameUi
         Return messages
     End Function
 
+    ''' <summary>Runs one tick of a form's timer, as if its interval had passed.</summary>
+    Friend Sub Tick(ByVal timer As Timer)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(timer, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A timer of a form, by its name in the designer.</summary>
+    Friend Function TimerOf(ByVal owner As Form, ByVal name As String) As Timer
+        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner), Timer)
+    End Function
+
+    ''' <summary>A control of a form, by its name in the designer.</summary>
+    Friend Function Part(ByVal owner As Control, ByVal name As String) As Control
+        Return owner.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Moves the mouse over a point of the form.</summary>
+    Friend Sub Hover(ByVal target As Control, ByVal where As Drawing.Point)
+        GetType(Control).GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New MouseEventArgs(MouseButtons.None, 0, where.X, where.Y, 0)})
+    End Sub
+
+    Friend Function ShownForm(Of T As Form)() As T
+        For Each openForm As Form In Application.OpenForms
+            If TypeOf openForm Is T AndAlso openForm.Visible Then Return CType(openForm, T)
+        Next
+        Return Nothing
+    End Function
+
     Friend Function IsOpen(ByVal formType As Type) As Boolean
         For Each openForm As Form In Application.OpenForms
             If openForm.GetType() Is formType AndAlso openForm.Visible Then Return True

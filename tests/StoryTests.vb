@@ -1,0 +1,197 @@
+Imports System.IO
+
+''' <summary>
+''' Story mode: the chapter menu, the trips, the Aztec intro, the two boards and the results.
+''' Timers are ticked by hand, so a fade of twenty frames takes no time.
+''' </summary>
+Public Class StoryTests
+    Implements IDisposable
+
+    Public Sub New()
+        MuteAll = False
+        MyName = "Story"
+        TimeStart = Date.Now
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    ''' <summary>The answer to the problem the board shows, worked out from what it shows.</summary>
+    Private Function ShownAnswer(ByVal board As Form) As Long
+        Dim value1 As Long = CLng(Part(board, "Value1").Text)
+        Dim value2 As Long = CLng(Part(board, "Value2").Text)
+        Select Case Part(board, "lblProblemType").Text
+            Case "+"
+                Dim value3 As Control = Part(board, "Value3")
+                Return value1 + value2 + If(value3.Visible, CLng(value3.Text), 0)
+            Case "-"
+                Return value2 - value1
+            Case Else
+                Return value2 * value1
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Places the next hidden clue, finds it with the mouse, opens it and answers it, right or off
+    ''' by one.
+    ''' </summary>
+    Private Sub AnswerNextClue(ByVal board As Form, Optional ByVal offBy As Integer = 0)
+        Tick(TimerOf(board, "NextTimer"))
+        Dim clue As Control = Part(board, "Clue")
+        Assert.False(clue.Visible)
+        Hover(board, clue.Location + New Drawing.Size(clue.Width \ 2, clue.Height \ 2))
+        Assert.True(clue.Visible)
+        ClickOn(clue)
+        Part(board, "txtAnswer").Text = CStr(ShownAnswer(board) + offBy)
+        ClickOn(Part(board, "btnDone"))
+    End Sub
+
+    ''' <summary>Once the stage's clues are found, fades out to the next area and back in.</summary>
+    Private Sub MoveToNextArea(ByVal board As Form)
+        Tick(TimerOf(board, "NextTimer"))
+        Dim fadeOut As Timer = TimerOf(board, "FadeOut")
+        Dim fadeIn As Timer = TimerOf(board, "FadeIn")
+        Assert.True(fadeOut.Enabled)
+        Do While fadeOut.Enabled
+            Tick(fadeOut)
+        Loop
+        Do While fadeIn.Enabled AndAlso Not board.IsDisposed
+            Tick(fadeIn)
+        Loop
+    End Sub
+
+    ''' <summary>Plays every area of a board in the code's quick mode, one clue an area.</summary>
+    Private Sub PlayThrough(ByVal board As Form)
+        board.Show()
+        For area As Integer = 0 To 8
+            AnswerNextClue(board)
+            MoveToNextArea(board)
+        Next
+        Assert.True(board.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub StoryOpensTheChapterMenuWhoseChaptersStartTheirTrips()
+        Dim modes As New frmModeMenu()
+        modes.Show()
+        ClickOn(modes.StoryMode)
+        Dim chapters As frmChapterMenu = ShownForm(Of frmChapterMenu)()
+        Assert.NotNull(chapters)
+        ClickOn(chapters.Chapter1)
+        Assert.True(ShownForm(Of frmTravel)().UStoAztec.Enabled)
+        CloseAll()
+        chapters = New frmChapterMenu()
+        chapters.Show()
+        ClickOn(chapters.Chapter2)
+        Assert.True(ShownForm(Of frmTravel)().AztectoEgypt.Enabled)
+        Assert.False(IsOpen(GetType(frmChapterMenu)))
+    End Sub
+
+    <Fact>
+    Public Sub ClicksRushTheTripToTheAztecIntro()
+        Global.LorlaLor.My.Forms.frmTravel.GoingToAztec()
+        Dim trip As frmTravel = ShownForm(Of frmTravel)()
+        For click As Integer = 1 To 20
+            If IsOpen(GetType(frmAztecsIntro)) Then Exit For
+            ClickOn(trip.TravelBlips)
+            Wait(60)
+        Next
+        Assert.True(IsOpen(GetType(frmAztecsIntro)))
+        Assert.True(trip.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub IntroTakesNameAndAgeThenOpensTheBoardAtThatGrade()
+        Dim intro As New frmAztecsIntro()
+        intro.Show()
+        Do Until intro.Input.Visible
+            Tick(intro.StepTimer)
+        Loop
+        intro.Input.Text = ""
+        ClickOn(intro.btnContinue)
+        Assert.True(intro.Input.Visible)
+        Assert.False(intro.StepTimer.Enabled)
+        intro.Input.Text = "Ada"
+        ClickOn(intro.btnContinue)
+        Assert.Equal("Ada", MyName)
+        Do Until intro.Input.Visible
+            Tick(intro.StepTimer)
+        Loop
+        intro.Input.Text = "eight"
+        ClickOn(intro.btnContinue)
+        Assert.Equal("", intro.Input.Text)
+        Assert.True(intro.Input.Visible)
+        intro.Input.Text = "8"
+        ClickOn(intro.btnContinue)
+        Assert.Equal(8S, MyAge)
+        Do Until intro.Clue.Visible AndAlso Not intro.StepTimer.Enabled
+            Tick(intro.StepTimer)
+        Loop
+        ClickOn(intro.Clue)
+        Do Until intro.IsDisposed
+            Tick(intro.StepTimer)
+        Loop
+        Assert.Equal(3, ShownForm(Of frmAztecs)().MyDifficulty)
+    End Sub
+
+    <Fact>
+    Public Sub AztecBoardCountsRightWrongAndEmptyAnswers()
+        Dim board As New frmAztecs With {.MyDifficulty = 5}
+        board.Show()
+        For problem As Integer = 1 To 6
+            AnswerNextClue(board)
+            Assert.Equal(problem, board.StageTracker)
+            Assert.Equal(problem, CorrectAnswers)
+            Assert.Equal(problem, board.CtlclueCounter.GoldCount)
+        Next
+        Assert.True(board.CtlGoldCounter.GoldCount > 5 + 5)
+        AnswerNextClue(board, offBy:=1)
+        Assert.Equal(1, IncorrectAnswers)
+        Assert.Equal(6, board.StageTracker)
+        Tick(board.NextTimer)
+        Hover(board, board.Clue.Location + New Drawing.Size(5, 5))
+        ClickOn(board.Clue)
+        board.txtAnswer.Text = ""
+        ClickOn(board.btnDone)
+        Assert.Equal(7, TotalAnswers)
+        Assert.True(board.PanelProblem.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AztecBoardFadesThroughItsAreasThenFliesToEgypt()
+        Dim board As New frmAztecs With {.MyDifficulty = 1982}
+        board.Show()
+        AnswerNextClue(board)
+        MoveToNextArea(board)
+        Assert.Equal(1S, board.CurrentStage)
+        Assert.Equal(0S, board.StageTracker)
+        Assert.False(board.Fader.Visible)
+        For area As Integer = 1 To 8
+            AnswerNextClue(board)
+            MoveToNextArea(board)
+        Next
+        Assert.True(board.IsDisposed)
+        Assert.True(ShownForm(Of frmTravel)().AztectoEgypt.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub EgyptBoardEndsInTheReportAndContinueShowsTheModeMenu()
+        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LorlaLor")
+        MyName = "Report" & Guid.NewGuid().ToString("N")
+        Dim board As New frmEgypt With {.MyDifficulty = 1982}
+        board.Show()
+        AnswerNextClue(board, offBy:=1)
+        PlayThrough(board)
+        Dim results As frmResults = ShownForm(Of frmResults)()
+        Dim report As String = File.ReadAllText(Directory.GetFiles(folder, "Name_" & MyName & "_*.html").Single())
+        Assert.Contains("Name: " & MyName, report)
+        Assert.Contains("9 out of  10 correct.90% correct.", report)
+        Assert.Contains("ALL PROBLEMS", report)
+        Assert.Contains("CORRECT PROBLEMS", report)
+        Assert.Contains("INCORRECT PROBLEMS", report)
+        ClickOn(results.btnExit)
+        Assert.True(IsOpen(GetType(frmModeMenu)))
+        Assert.True(results.IsDisposed)
+    End Sub
+End Class
