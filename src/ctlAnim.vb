@@ -96,7 +96,7 @@ Public Class ctlAnim
             MessageBox.Show(ex.Message)
         End Try
     End Sub
-    Private Sub FrameCounter_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrameCounter_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FrameCounter.Tick
         Try
 
             ' The parent and the control are invalidated around the frame swap because the
@@ -112,8 +112,9 @@ Public Class ctlAnim
                     imgIndex = 0
                 Else
                     FrameCounter.Enabled = False
+                    ' Dispose also takes the control off its parent, which is then Nothing.
                     Me.Dispose()
-                    Parent.Controls.Remove(Me)
+                    Exit Sub
                 End If
             Else
                 imgIndex += 1

@@ -127,6 +127,8 @@ Public Class ctlSlideMessage
     End Sub
 
     Private Sub PopupGoAway_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PopupGoAway.Tick
+        PopupGoAway.Enabled = False
+        SliderStep += 1
     End Sub
 
 End Class

@@ -285,6 +285,7 @@ Public Class frmArcadeFactPractice
         Else
             ' Both fields must be filled in before starting. The first problem appears on the
             ' first timer tick, not immediately.
+            MyName = Input.Text
             NextTimer.Enabled = True
             InfoPanel.Visible = False
         End If
@@ -305,9 +306,13 @@ Public Class frmArcadeFactPractice
         EndAmbience1()
         BackgroundMusic0(System.Environment.CurrentDirectory & "\Assets\Sound\Adventurer.mp3", -10)
         frmModeMenu.Show()
-        ' The report is opened only if it exists under My Documents with the same name.
-        If System.IO.File.Exists((Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & strFileName)) = True Then
-            Process.Start(System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & strFileName)
+        ' SaveToFile has replaced strFileName with the report's full path.
+        If System.IO.File.Exists(strFileName) = True Then
+            Try
+                Process.Start(strFileName)
+            Catch ex As System.ComponentModel.Win32Exception
+                ' No viewer could be started; the report stays in Documents\LorlaLor.
+            End Try
         End If
         Me.Close()
 

@@ -106,8 +106,8 @@ Public Class frmArcadeTimedChallenge
         'When child completes this game they are returned to the mode menu
         'The session answers and problems are save in a file within documents/my documents
         Dim MyFileName As String = Nothing
-        ' The leading backslash is needed because the name is joined straight onto the Personal
-        ' folder path in the lines below.
+        ' The leading backslash is needed because SaveToFile joins the name straight onto the
+        ' Documents\LorlaLor folder path.
         MyFileName = "\Name_" & Input.Text.ToString & "_Age_Unknown_Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
         ' VB "/" divides as floating point. For example, 7 out of 9 gives 77.777..., which rounds
         ' to 77.78.
@@ -122,9 +122,13 @@ Public Class frmArcadeTimedChallenge
         ' The mode menu is shown before this form closes, so the learner is never left without a
         ' window.
         frmModeMenu.Show()
-        ' The report is opened only if a file exists at the same path the name was built for.
-        If System.IO.File.Exists(GetFolderPath(SpecialFolder.Personal) & MyFileName) Then
-            System.Diagnostics.Process.Start(GetFolderPath(SpecialFolder.Personal) & MyFileName)
+        ' SaveToFile has replaced MyFileName with the report's full path.
+        If System.IO.File.Exists(MyFileName) Then
+            Try
+                System.Diagnostics.Process.Start(MyFileName)
+            Catch ex As System.ComponentModel.Win32Exception
+                ' No viewer could be started; the report stays in Documents\LorlaLor.
+            End Try
         End If
         Me.Close()
     End Sub
@@ -432,6 +436,7 @@ Public Class frmArcadeTimedChallenge
         Else
             ' The first problem comes from NextTimer, 1.5 seconds after Go is pressed. Both the
             ' name and the top number must be filled in first.
+            MyName = Input.Text
             CtlTime1.StartTime()
             CtlTime1.Visible = True
             NextTimer.Enabled = True
@@ -472,8 +477,12 @@ Public Class frmArcadeTimedChallenge
         EndAmbience1()
         BackgroundMusic0(CurDir() & "\Assets\Sound\Adventurer.mp3", -10)
         frmModeMenu.Show()
-        If System.IO.File.Exists(GetFolderPath(SpecialFolder.Personal) & MyFileName) Then
-            System.Diagnostics.Process.Start(GetFolderPath(SpecialFolder.Personal) & MyFileName)
+        If System.IO.File.Exists(MyFileName) Then
+            Try
+                System.Diagnostics.Process.Start(MyFileName)
+            Catch ex As System.ComponentModel.Win32Exception
+                ' No viewer could be started; the report stays in Documents\LorlaLor.
+            End Try
         End If
         Me.Close()
     End Sub

@@ -44,9 +44,9 @@ Public Class frmArcadeVersus
     ''' </summary>
     Public TotalProblemsToDo As Integer = 0
     Private Sub frmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' PanelProblem is hidden after a correct answer or an Elsa win, which stops Enter from
-        ' submitting again in that round.
-        If PanelProblem.Visible = True Then
+        ' The player's PanelProblem2 is hidden after any answer or an Elsa win, which stops Enter
+        ' from submitting again in that round.
+        If PanelProblem2.Visible = True Then
             If txtAnswer.Text Is Nothing = False Then                   'IF answer is not nothing
                 If e.KeyValue = 13 Then 'enter          'IF enter was pressed
                     btnDone_Click(Me, Nothing)              'Check answer
@@ -369,14 +369,14 @@ Public Class frmArcadeVersus
         btnDone.BackgroundImage = My.Resources.Resources.Answer
     End Sub
 
-    Private Sub txtAnswer_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtAnswer.TextChanged
+    Private Sub txtAnswer_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtAnswer2.TextChanged
         'If the input is not a number, don't let them type it.
-        If txtAnswer.Text = "" Then
+        If txtAnswer2.Text = "" Then
         Else
             ' Assigning Text raises TextChanged again, so trimming repeats until the text is
             ' numeric or empty. IsNumeric also passes entries such as -3 or 2.5.
-            If IsNumeric(txtAnswer.Text) = False Then
-                txtAnswer.Text = txtAnswer.Text.Substring(0, txtAnswer.Text.Length - 1)
+            If IsNumeric(txtAnswer2.Text) = False Then
+                txtAnswer2.Text = txtAnswer2.Text.Substring(0, txtAnswer2.Text.Length - 1)
             End If
         End If
     End Sub
@@ -501,8 +501,8 @@ Public Class frmArcadeVersus
             NextTimer.Enabled = False
 
             Dim strFileName As String = Nothing
-            ' The leading backslash is there because the name is appended to a folder path, as
-            ' btnBack_Click does with the Personal folder. Parts are not zero-padded, e.g. 9:05:07
+            ' The leading backslash is there because SaveToFile appends the name to the
+            ' Documents\LorlaLor folder path. Parts are not zero-padded, e.g. 9:05:07
             ' gives _Time_9_5_7. Two saves for one name in the same second get the same file name.
             strFileName = "\Name_" & Me.Input.Text.ToString & "_Age_Unknown_Date_" & DateAndTime.Now.Month & "_" & DateAndTime.Now.Day & "_" & DateAndTime.Now.Year & "_Time_" & DateAndTime.Now.Hour & "_" & DateAndTime.Now.Minute & "_" & DateAndTime.Now.Second & ".html"
             ' "/" gives a Double here, e.g. 7 of 9 gives 77.78.
@@ -597,6 +597,7 @@ Public Class frmArcadeVersus
             Input2.Select()
             Exit Sub
         End If
+        MyName = Input.Text
         InfoPanel.Visible = False
         SliderMessage.NewMessage(My.Resources.Resources.YouElsaRace, 4500, False, False)
         ' StepTimer fires once after 6.5 s and then starts the first round.
@@ -636,10 +637,14 @@ Public Class frmArcadeVersus
         EndAmbience1()
         BackgroundMusic0(Environment.CurrentDirectory & "\Assets\Sound\Adventurer.mp3", -10)
         frmModeMenu.Show()
-        ' Only this path opens the report, and only if it exists in the Personal folder. The
-        ' normal session end does not open it.
-        If System.IO.File.Exists(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & strFileName) Then
-            System.Diagnostics.Process.Start(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & strFileName)
+        ' Only this path opens the report, which SaveToFile has saved at the full path now in
+        ' strFileName. The normal session end does not open it.
+        If System.IO.File.Exists(strFileName) Then
+            Try
+                System.Diagnostics.Process.Start(strFileName)
+            Catch ex As System.ComponentModel.Win32Exception
+                ' No viewer could be started; the report stays in Documents\LorlaLor.
+            End Try
         End If
         Me.Close()
     End Sub

@@ -68,6 +68,35 @@ Friend Module GameUi
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' The answer to the problem a form shows, worked out from its value and sign labels, by name.
+    ''' A third addend counts while it is shown.
+    ''' </summary>
+    Friend Function ShownAnswer(ByVal owner As Form, ByVal value1Name As String, ByVal value2Name As String, ByVal signName As String, Optional ByVal value3Name As String = Nothing) As Long
+        Dim value1 As Long = CLng(Part(owner, value1Name).Text)
+        Dim value2 As Long = CLng(Part(owner, value2Name).Text)
+        Select Case Part(owner, signName).Text
+            Case "+"
+                Dim value3 As Control = If(value3Name Is Nothing, Nothing, Part(owner, value3Name))
+                Return value1 + value2 + If(value3 IsNot Nothing AndAlso value3.Visible, CLng(value3.Text), 0)
+            Case "-"
+                Return value2 - value1
+            Case Else
+                Return value2 * value1
+        End Select
+    End Function
+
+    ''' <summary>Presses a key on a form, as its KeyDown handler sees it.</summary>
+    Friend Sub PressKey(ByVal target As Form, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>The report SaveToFile wrote for a player, read back.</summary>
+    Friend Function ReportOf(ByVal playerName As String) As String
+        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LorlaLor")
+        Return IO.File.ReadAllText(IO.Directory.GetFiles(folder, "Name_" & playerName & "_*.html").Single())
+    End Function
+
     Friend Function IsOpen(ByVal formType As Type) As Boolean
         For Each openForm As Form In Application.OpenForms
             If openForm.GetType() Is formType AndAlso openForm.Visible Then Return True

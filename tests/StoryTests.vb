@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Story mode: the chapter menu, the trips, the Aztec intro, the two boards and the results.
 ''' Timers are ticked by hand, so a fade of twenty frames takes no time.
@@ -17,21 +15,6 @@ Public Class StoryTests
         CloseAll()
     End Sub
 
-    ''' <summary>The answer to the problem the board shows, worked out from what it shows.</summary>
-    Private Function ShownAnswer(ByVal board As Form) As Long
-        Dim value1 As Long = CLng(Part(board, "Value1").Text)
-        Dim value2 As Long = CLng(Part(board, "Value2").Text)
-        Select Case Part(board, "lblProblemType").Text
-            Case "+"
-                Dim value3 As Control = Part(board, "Value3")
-                Return value1 + value2 + If(value3.Visible, CLng(value3.Text), 0)
-            Case "-"
-                Return value2 - value1
-            Case Else
-                Return value2 * value1
-        End Select
-    End Function
-
     ''' <summary>
     ''' Places the next hidden clue, finds it with the mouse, opens it and answers it, right or off
     ''' by one.
@@ -43,7 +26,7 @@ Public Class StoryTests
         Hover(board, clue.Location + New Drawing.Size(clue.Width \ 2, clue.Height \ 2))
         Assert.True(clue.Visible)
         ClickOn(clue)
-        Part(board, "txtAnswer").Text = CStr(ShownAnswer(board) + offBy)
+        Part(board, "txtAnswer").Text = CStr(ShownAnswer(board, "Value1", "Value2", "lblProblemType", "Value3") + offBy)
         ClickOn(Part(board, "btnDone"))
     End Sub
 
@@ -177,14 +160,13 @@ Public Class StoryTests
 
     <Fact>
     Public Sub EgyptBoardEndsInTheReportAndContinueShowsTheModeMenu()
-        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LorlaLor")
         MyName = "Report" & Guid.NewGuid().ToString("N")
         Dim board As New frmEgypt With {.MyDifficulty = 1982}
         board.Show()
         AnswerNextClue(board, offBy:=1)
         PlayThrough(board)
         Dim results As frmResults = ShownForm(Of frmResults)()
-        Dim report As String = File.ReadAllText(Directory.GetFiles(folder, "Name_" & MyName & "_*.html").Single())
+        Dim report As String = ReportOf(MyName)
         Assert.Contains("Name: " & MyName, report)
         Assert.Contains("9 out of  10 correct.90% correct.", report)
         Assert.Contains("ALL PROBLEMS", report)
