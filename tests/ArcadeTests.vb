@@ -16,9 +16,29 @@ Public Class ArcadeTests
         CloseAll()
     End Sub
 
-    Private Function PlayerName() As String
-        Return "Arcade" & Guid.NewGuid().ToString("N")
+    ''' <summary>
+    ''' Opens a mode from the menu and starts a session: a new player's name, the top number
+    ''' and one operation ticked, by its box's name.
+    ''' </summary>
+    Private Function StartSession(Of T As Form)(ByVal mode As Control, ByVal top As String, ByVal operation As String, ByRef name As String) As T
+        ClickOn(mode)
+        Dim session As T = ShownForm(Of T)()
+        name = "Arcade" & Guid.NewGuid().ToString("N")
+        Part(session, "Input").Text = name
+        Part(session, "Input2").Text = top
+        ClickOn(Part(session, operation))
+        ClickOn(Part(session, "btnGo"))
+        Return session
     End Function
+
+    ''' <summary>Checks the session's report and that it has handed back to the mode menu.</summary>
+    Private Sub AssertReported(ByVal session As Form, ByVal name As String, ByVal scoreLine As String)
+        Dim report As String = ReportOf(name)
+        Assert.Contains("Name: " & name, report)
+        Assert.Contains(scoreLine, report)
+        Assert.True(IsOpen(GetType(frmModeMenu)))
+        Assert.True(session.IsDisposed)
+    End Sub
 
     <Fact>
     Public Sub FactPracticeGoWithoutNameStartsNothing()
@@ -33,13 +53,8 @@ Public Class ArcadeTests
 
     <Fact>
     Public Sub FactPracticeDealsTheTickedOperationCountsAnswersAndReports()
-        ClickOn(Modes.FactPractice)
-        Dim practice As frmArcadeFactPractice = ShownForm(Of frmArcadeFactPractice)()
-        Dim name As String = PlayerName()
-        practice.Input.Text = name
-        practice.Input2.Text = "7"
-        ClickOn(practice.CtlCheckBoxProbs1.subt)
-        ClickOn(practice.btnGo)
+        Dim name As String = Nothing
+        Dim practice As frmArcadeFactPractice = StartSession(Of frmArcadeFactPractice)(Modes.FactPractice, "7", "subt", name)
         For problem As Integer = 1 To 5
             Tick(practice.NextTimer)
             Assert.Equal("-", practice.lblProblemType.Text)
@@ -51,22 +66,13 @@ Public Class ArcadeTests
         Assert.Equal(4, CorrectAnswers)
         Assert.Equal(1, IncorrectAnswers)
         ClickOn(practice.btnBack)
-        Dim report As String = ReportOf(name)
-        Assert.Contains("Name: " & name, report)
-        Assert.Contains("4 out of  5 correct.80% correct.", report)
-        Assert.True(IsOpen(GetType(frmModeMenu)))
-        Assert.True(practice.IsDisposed)
+        AssertReported(practice, name, "4 out of  5 correct.80% correct.")
     End Sub
 
     <Fact>
     Public Sub TimedChallengeCountsDownAndEndsWhenTimeIsUp()
-        ClickOn(Modes.TimeChallenge)
-        Dim challenge As frmArcadeTimedChallenge = ShownForm(Of frmArcadeTimedChallenge)()
-        Dim name As String = PlayerName()
-        challenge.Input.Text = name
-        challenge.Input2.Text = "5"
-        ClickOn(challenge.CtlCheckBoxProbs1.add)
-        ClickOn(challenge.btnGo)
+        Dim name As String = Nothing
+        Dim challenge As frmArcadeTimedChallenge = StartSession(Of frmArcadeTimedChallenge)(Modes.TimeChallenge, "5", "add", name)
         Dim clock As ctlTime = challenge.CtlTime1
         Assert.True(clock.Timer.Enabled)
         Tick(clock.Timer)
@@ -77,22 +83,13 @@ Public Class ArcadeTests
         ClickOn(challenge.btnDone)
         clock.MinuteTensValue = 0 : clock.MinuteOnesValue = 0 : clock.SecondTensValue = 0 : clock.SecondOnesValue = 0
         Tick(clock.Timer)
-        Dim report As String = ReportOf(name)
-        Assert.Contains("Name: " & name, report)
-        Assert.Contains("1 out of  1 correct.100% correct.", report)
-        Assert.True(IsOpen(GetType(frmModeMenu)))
-        Assert.True(challenge.IsDisposed)
+        AssertReported(challenge, name, "1 out of  1 correct.100% correct.")
     End Sub
 
     <Fact>
     Public Sub VersusDropsLettersCountsEachAnswerOnceAndEndsAfterTwenty()
-        ClickOn(Modes.Versus)
-        Dim race As frmArcadeVersus = ShownForm(Of frmArcadeVersus)()
-        Dim name As String = PlayerName()
-        race.Input.Text = name
-        race.Input2.Text = "9"
-        ClickOn(race.CtlCheckBoxProbs1.mult)
-        ClickOn(race.btnGo)
+        Dim name As String = Nothing
+        Dim race As frmArcadeVersus = StartSession(Of frmArcadeVersus)(Modes.Versus, "9", "mult", name)
         Tick(race.StepTimer)
         For answer As Integer = 1 To 20
             Tick(race.NextTimer)
@@ -112,10 +109,6 @@ Public Class ArcadeTests
             End If
         Next
         Tick(race.NextTimer)
-        Dim report As String = ReportOf(name)
-        Assert.Contains("Name: " & name, report)
-        Assert.Contains("19 out of  20 correct.95% correct.", report)
-        Assert.True(IsOpen(GetType(frmModeMenu)))
-        Assert.True(race.IsDisposed)
+        AssertReported(race, name, "19 out of  20 correct.95% correct.")
     End Sub
 End Class
