@@ -169,9 +169,9 @@ Public Class StoryTests
         Dim report As String = ReportOf(MyName)
         Assert.Contains("Name: " & MyName, report)
         Assert.Contains("9 out of  10 correct.90% correct.", report)
-        Assert.Contains("ALL PROBLEMS", report)
-        Assert.Contains("CORRECT PROBLEMS", report)
-        Assert.Contains("INCORRECT PROBLEMS", report)
+        For Each list As String In {"ALL PROBLEMS", "CORRECT PROBLEMS", "INCORRECT PROBLEMS"}
+            Assert.Matches(list & "</font></b><br>\d+[-+x]\d+=\d+ ", report)
+        Next
         ClickOn(results.btnExit)
         Assert.True(IsOpen(GetType(frmModeMenu)))
         Assert.True(results.IsDisposed)
