@@ -46,13 +46,13 @@ Public Class frmResults
                 If MuteAll = False Then BackgroundMusic4(System.Environment.CurrentDirectory & "\Assets\Sound\Credits.mp3", -2000)
                 ' Parts are not zero padded: 9:05:03 gives _Time_9_5_3. The same name and age
                 ' within one second give the same file name.
-                FullPath = "\" & "Name_" & MyName.ToString & "_Age_" & MyAge.ToString & "_" & "Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
+                FullPath = "\" & "Name_" & MyName & "_Age_" & MyAge.ToString & "_" & "Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
                 ' 7 of 8 gives "7 out of  8 correct.87.5% correct."
                 SaveToFile(CorrectAnswers & " out of  " & TotalAnswers & " correct." & Math.Round(CorrectAnswers / TotalAnswers * 100, 2) & "% correct.", FullPath)
             Case "Aztec_Only"
                 Me.BackgroundImage = My.Resources.Aztec_ClosingScene
                 If MuteAll = False Then BackgroundMusic4(System.Environment.CurrentDirectory & "\Assets\Sound\Credits.mp3", -2000)
-                FullPath = "\" & "Name_" & MyName.ToString & "_Age_" & MyAge.ToString & "_" & "Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
+                FullPath = "\" & "Name_" & MyName & "_Age_" & MyAge.ToString & "_" & "Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
 
                 SaveToFile(CorrectAnswers & " out of  " & TotalAnswers & " correct." & Math.Round(CorrectAnswers / TotalAnswers * 100, 2) & "% correct.", FullPath)
 

@@ -176,4 +176,14 @@ Public Class StoryTests
         Assert.True(IsOpen(GetType(frmModeMenu)))
         Assert.True(results.IsDisposed)
     End Sub
+
+    <Fact>
+    Public Sub ResultsWithoutANameStillWriteTheReport()
+        MyName = Nothing
+        Dim started As Date = Date.Now.AddSeconds(-1)
+        Dim results As New frmResults()
+        results.Show()
+        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LorlaLor")
+        Assert.Contains(IO.Directory.GetFiles(folder, "Name__Age_*.html"), Function(report) IO.File.GetLastWriteTime(report) >= started)
+    End Sub
 End Class
