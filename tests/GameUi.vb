@@ -91,10 +91,12 @@ Friend Module GameUi
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New KeyEventArgs(key)})
     End Sub
 
+    ''' <summary>Where SaveToFile writes its reports.</summary>
+    Friend ReadOnly ReportsFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LorlaLor")
+
     ''' <summary>The report SaveToFile wrote for a player, read back.</summary>
     Friend Function ReportOf(ByVal playerName As String) As String
-        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LorlaLor")
-        Return IO.File.ReadAllText(IO.Directory.GetFiles(folder, "Name_" & playerName & "_*.html").Single())
+        Return IO.File.ReadAllText(IO.Directory.GetFiles(ReportsFolder, "Name_" & playerName & "_*.html").Single())
     End Function
 
     Friend Function IsOpen(ByVal formType As Type) As Boolean

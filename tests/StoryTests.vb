@@ -183,7 +183,6 @@ Public Class StoryTests
         Dim started As Date = Date.Now.AddSeconds(-1)
         Dim results As New frmResults()
         results.Show()
-        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LorlaLor")
-        Assert.Contains(IO.Directory.GetFiles(folder, "Name__Age_*.html"), Function(report) IO.File.GetLastWriteTime(report) >= started)
+        Assert.Contains(IO.Directory.GetFiles(ReportsFolder, "Name__Age_*.html"), Function(report) IO.File.GetLastWriteTime(report) >= started)
     End Sub
 End Class
