@@ -96,4 +96,10 @@ Public Class RegistrationTests
         Assert.False(Global.LorlaLor.My.Settings.Registered)
         Assert.True(IsOpen(GetType(frmRegister)))
     End Sub
+
+    <Fact>
+    Public Sub SupportLinkLeavesTheRegistrationOpen()
+        ClickOn(Register.Label6)
+        Assert.True(IsOpen(GetType(frmRegister)))
+    End Sub
 End Class
