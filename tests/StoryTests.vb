@@ -9,6 +9,8 @@ Public Class StoryTests
         MuteAll = False
         MyName = "Story"
         TimeStart = Date.Now
+        ' The real pointer waits in the screen's corner, off the boards, so only Hover finds a clue.
+        Cursor.Position = Drawing.Point.Empty
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
