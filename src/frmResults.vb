@@ -57,6 +57,9 @@ Public Class frmResults
                 SaveToFile(CorrectAnswers & " out of  " & TotalAnswers & " correct." & Math.Round(CorrectAnswers / TotalAnswers * 100, 2) & "% correct.", FullPath)
 
         End Select
+        TotalAnswers = 0
+        CorrectAnswers = 0
+        IncorrectAnswers = 0
 
     End Sub
 

@@ -246,6 +246,9 @@ Module modPublic
             'of the stream writer.
             Writer.Write(FilePath)
             Writer.Close()
+            SessionProblems.Clear()
+            ResponseArrayCorrect.Clear()
+            ResponseArrayIncorrect.Clear()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -70,6 +70,20 @@ Public Class ArcadeTests
     End Sub
 
     <Fact>
+    Public Sub FactPracticeReportListsOnlyItsOwnSession()
+        Dim name As String = Nothing
+        For Each offBy As Integer In {1, 0}
+            Dim practice As frmArcadeFactPractice = StartSession(Of frmArcadeFactPractice)(ShownForm(Of frmModeMenu)().FactPractice, "7", "add", name)
+            Tick(practice.NextTimer)
+            practice.txtAnswer.Text = CStr(ShownAnswer(practice, "Value1", "Value2", "lblProblemType") + offBy)
+            ClickOn(practice.btnDone)
+            ClickOn(practice.btnBack)
+        Next
+        Dim report As String = ReportOf(name)
+        Assert.Equal({1, 1, 0}, {"ALL PROBLEMS", "CORRECT PROBLEMS", "INCORRECT PROBLEMS"}.Select(Function(list) ListedUnder(report, list)))
+    End Sub
+
+    <Fact>
     Public Sub TimedChallengeCountsDownAndEndsWhenTimeIsUp()
         Dim name As String = Nothing
         Dim challenge As frmArcadeTimedChallenge = StartSession(Of frmArcadeTimedChallenge)(Modes.TimeChallenge, "5", "add", name)

@@ -99,6 +99,11 @@ Friend Module GameUi
         Return IO.File.ReadAllText(IO.Directory.GetFiles(ReportsFolder, "Name_" & playerName & "_*.html").Single())
     End Function
 
+    ''' <summary>How many problems a report lists under one of its headings.</summary>
+    Friend Function ListedUnder(ByVal report As String, ByVal heading As String) As Integer
+        Return Text.RegularExpressions.Regex.Match(report, heading & "</font></b>((<br>[^<]+)*)").Groups(2).Captures.Count
+    End Function
+
     Friend Function IsOpen(ByVal formType As Type) As Boolean
         For Each openForm As Form In Application.OpenForms
             If openForm.GetType() Is formType AndAlso openForm.Visible Then Return True

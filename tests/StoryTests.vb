@@ -180,6 +180,23 @@ Public Class StoryTests
     End Sub
 
     <Fact>
+    Public Sub EachResultsReportCountsAndListsOnlyItsOwnBoard()
+        For Each player As String In {"First", "Second"}
+            MyName = player & Guid.NewGuid().ToString("N")
+            Dim board As New frmEgypt With {.MyDifficulty = 1982}
+            If player = "First" Then
+                board.Show()
+                AnswerNextClue(board, offBy:=1)
+            End If
+            PlayThrough(board)
+            ClickOn(ShownForm(Of frmResults)().btnExit)
+        Next
+        Dim report As String = ReportOf(MyName)
+        Assert.Contains("9 out of  9 correct.100% correct.", report)
+        Assert.Equal({9, 9, 0}, {"ALL PROBLEMS", "CORRECT PROBLEMS", "INCORRECT PROBLEMS"}.Select(Function(list) ListedUnder(report, list)))
+    End Sub
+
+    <Fact>
     Public Sub ResultsWithoutANameStillWriteTheReport()
         MyName = Nothing
         Dim started As Date = Date.Now.AddSeconds(-1)
