@@ -662,6 +662,7 @@ Public Class frmAztecs
                 Case 3
                     lblProblemType.Text = "x"
                     Numbers = 2
+                    Me.Value3.Visible = False
                     LowRange = 0
                     Select Case DifficultyLevel
                         Case 0

@@ -689,6 +689,7 @@ Public Class frmEgypt
                 Case 3 'multiplication
                     Me.lblProblemType.Text = "x"
                     Numbers = 2
+                    Me.Value3.Visible = False
                     ' LowRange is a field, and nothing here sets it back to 1. After the first
                     ' multiplication problem, every later addition and subtraction problem in this
                     ' form also draws from 0 upward.

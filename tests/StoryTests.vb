@@ -144,6 +144,21 @@ Public Class StoryTests
     End Sub
 
     <Fact>
+    Public Sub AMultiplicationAfterAThreeNumberAdditionHidesTheThirdNumber()
+        For Each board As Form In New Form() {New frmAztecs(), New frmEgypt()}
+            board.Show()
+            Dim thirdWasShown As Boolean = False
+            For problem As Integer = 1 To 300
+                CObj(board).NewProblem(board, DifficultyLevel:=3)
+                If thirdWasShown AndAlso Part(board, "lblProblemType").Text = "x" Then Exit For
+                thirdWasShown = Part(board, "Value3").Visible
+            Next
+            Assert.True(thirdWasShown AndAlso Part(board, "lblProblemType").Text = "x", "No multiplication followed a three-number addition.")
+            Assert.False(Part(board, "Value3").Visible)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AztecBoardFadesThroughItsAreasThenFliesToEgypt()
         Dim board As New frmAztecs With {.MyDifficulty = 1982}
         board.Show()
