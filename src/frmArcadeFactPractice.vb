@@ -308,11 +308,7 @@ Public Class frmArcadeFactPractice
         frmModeMenu.Show()
         ' SaveToFile has replaced strFileName with the report's full path.
         If System.IO.File.Exists(strFileName) = True Then
-            Try
-                Process.Start(strFileName)
-            Catch ex As System.ComponentModel.Win32Exception
-                ' No viewer could be started; the report stays in Documents\LorlaLor.
-            End Try
+            OpenInViewer(strFileName)
         End If
         Me.Close()
 

@@ -124,11 +124,7 @@ Public Class frmArcadeTimedChallenge
         frmModeMenu.Show()
         ' SaveToFile has replaced MyFileName with the report's full path.
         If System.IO.File.Exists(MyFileName) Then
-            Try
-                System.Diagnostics.Process.Start(MyFileName)
-            Catch ex As System.ComponentModel.Win32Exception
-                ' No viewer could be started; the report stays in Documents\LorlaLor.
-            End Try
+            OpenInViewer(MyFileName)
         End If
         Me.Close()
     End Sub
@@ -478,11 +474,7 @@ Public Class frmArcadeTimedChallenge
         BackgroundMusic0(CurDir() & "\Assets\Sound\Adventurer.mp3", -10)
         frmModeMenu.Show()
         If System.IO.File.Exists(MyFileName) Then
-            Try
-                System.Diagnostics.Process.Start(MyFileName)
-            Catch ex As System.ComponentModel.Win32Exception
-                ' No viewer could be started; the report stays in Documents\LorlaLor.
-            End Try
+            OpenInViewer(MyFileName)
         End If
         Me.Close()
     End Sub

@@ -640,11 +640,7 @@ Public Class frmArcadeVersus
         ' Only this path opens the report, which SaveToFile has saved at the full path now in
         ' strFileName. The normal session end does not open it.
         If System.IO.File.Exists(strFileName) Then
-            Try
-                System.Diagnostics.Process.Start(strFileName)
-            Catch ex As System.ComponentModel.Win32Exception
-                ' No viewer could be started; the report stays in Documents\LorlaLor.
-            End Try
+            OpenInViewer(strFileName)
         End If
         Me.Close()
     End Sub

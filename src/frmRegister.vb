@@ -70,11 +70,7 @@ Public Class frmRegister
     End Sub
 
     Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
-        Try
-            Process.Start("http://mathadventures.example/support.aspx")
-        Catch ex As System.ComponentModel.Win32Exception
-            ' No browser could be started; the registration form stays open.
-        End Try
+        OpenInViewer("http://mathadventures.example/support.aspx")
     End Sub
 
 End Class

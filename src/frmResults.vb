@@ -89,11 +89,7 @@ Public Class frmResults
 
         ' SaveToFile has replaced FullPath with the report's full path.
         If System.IO.File.Exists(FullPath) = True Then
-            Try
-                System.Diagnostics.Process.Start(FullPath)
-            Catch ex As System.ComponentModel.Win32Exception
-                ' No viewer could be started; the report stays in Documents\LorlaLor.
-            End Try
+            OpenInViewer(FullPath)
         End If
 
         frmModeMenu.Show()

@@ -253,6 +253,18 @@ Module modPublic
             MessageBox.Show(ex.Message)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Opens a report or a web page in its viewer. Where no viewer can be started, nothing opens
+    ''' and the game goes on.
+    ''' </summary>
+    Public Sub OpenInViewer(ByVal Target As String)
+        Try
+            Process.Start(Target)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' No viewer could be started; a report stays in Documents\LorlaLor.
+        End Try
+    End Sub
 #End Region
 
 #Region "Random Number"
