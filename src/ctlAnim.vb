@@ -47,14 +47,16 @@ Public Class ctlAnim
                 ImageList.Images.Add(New Bitmap(Frames(I).FullName))
             Next
 
+            Dim FirstFrame As New Bitmap(Frames(0).FullName)
             If SizeMod = 0 Then
                 ' The control's size comes from the first file's own pixels, not from the
                 ' ImageList, whose ImageSize is set to 80x80 in the designer.
-                Me.Size = New Size(New Bitmap(Frames(0).FullName).Width, New Bitmap(Frames(0).FullName).Height)
+                Me.Size = New Size(FirstFrame.Width, FirstFrame.Height)
             Else
 
-                Me.Size = New Size(New Bitmap(Frames(0).FullName).Width * SizeMod, New Bitmap(Frames(0).FullName).Height * SizeMod)
+                Me.Size = New Size(FirstFrame.Width * SizeMod, FirstFrame.Height * SizeMod)
             End If
+            FirstFrame.Dispose()
             FrameCounter.Enabled = True
 
             RepeatThis = RepeatAnimation
@@ -86,8 +88,8 @@ Public Class ctlAnim
             Dim PathStreamReader As New StreamReader(PathDefFile)
             PathDefinition = PathStreamReader.ReadToEnd()
             PathStreamReader.Close()
-            ' Each carriage-return-separated entry becomes one path point, read later as "x,y".
-            Dim PathDefs() As String = PathDefinition.Split(vbCr)
+            ' Each non-empty line becomes one path point, read later as "x,y".
+            Dim PathDefs() As String = PathDefinition.Split(New Char() {vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
 
             For I As Integer = 0 To PathDefs.Length - 1
                 PathMatrix.Add(PathDefs(I))
@@ -103,7 +105,9 @@ Public Class ctlAnim
             ' control's background is transparent and shows the parent through it.
             Parent.Invalidate(True)
             Invalidate(True)
+            Dim LastFrame As Image = BackgroundImage
             BackgroundImage = New Bitmap(ImageList.Images.Item(imgIndex))
+            If LastFrame IsNot Nothing Then LastFrame.Dispose()
 
             ' A repeating animation wraps to frame 0; otherwise the last frame ends the animation
             ' and the control removes itself.

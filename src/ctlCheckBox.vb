@@ -42,9 +42,9 @@ Public Class ctlCheckBox
         End If
 
         If FullScreenEnabled Then
-            FullScreen.BackgroundImage = My.Resources.check_off
-        Else
             FullScreen.BackgroundImage = My.Resources.check_on
+        Else
+            FullScreen.BackgroundImage = My.Resources.check_off
         End If
     End Sub
 End Class

@@ -23,6 +23,7 @@ Public Class ctlSlideMessage
         Me.BringToFront()
         Me.Visible = True
         ReturnSlider.Interval = TimeToShowMessage
+        KeepOnTruckinLeft = KeepOnTruckin
         With PB
             .BackgroundImage = MessageImage
             .BackColor = Color.Transparent
@@ -61,7 +62,7 @@ Public Class ctlSlideMessage
                     With PB
                         .Left -= 60
                     End With
-                    If PB.Left = -PB.Width + 10 Then
+                    If PB.Left <= -PB.Width + 10 Then
                         SliderStep = 0
                         Slider.Enabled = False
                         Me.Visible = False
@@ -88,20 +89,21 @@ Public Class ctlSlideMessage
     End Sub
 
     ''' <summary>
-    ''' Moves to the next phase at once, without waiting for the hold timer. CanSlide decides which
+    ''' Moves to the leaving phase at once, without waiting for the hold timer. CanSlide decides which
     ''' timer is stopped.
     ''' </summary>
     Public Sub AbortMessage()
         If CanSlide = True Then
             ReturnSlider.Enabled = False
-            SliderStep += 1
+            SliderStep = 2
         Else
             PopupGoAway.Enabled = False
-            SliderStep += 1
+            SliderStep = 2
         End If
     End Sub
 
     Private Sub ReturnSlider_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReturnSlider.Tick
+        ReturnSlider.Enabled = False
         SliderStep += 1
     End Sub
 

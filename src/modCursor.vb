@@ -7,25 +7,25 @@ Imports System.Runtime.InteropServices
 ''' runs.
 ''' </summary>
 Module modCursor
-    Private Declare Function LoadCursorFromFile Lib "user32" Alias "LoadCursorFromFileA" (ByVal lpFileName As String) As Long
-    Private Declare Function SetSystemCursor Lib "user32" (ByVal hcur As Long, ByVal id As Long) As Long
-    Private Declare Function GetCursor Lib "user32" () As Long
-    Private Declare Function CopyIcon Lib "user32" (ByVal hcur As Long) As Long
+    Private Declare Function LoadCursorFromFile Lib "user32" Alias "LoadCursorFromFileA" (ByVal lpFileName As String) As IntPtr
+    Private Declare Function SetSystemCursor Lib "user32" (ByVal hcur As IntPtr, ByVal id As Integer) As Integer
+    Private Declare Function GetCursor Lib "user32" () As IntPtr
+    Private Declare Function CopyIcon Lib "user32" (ByVal hcur As IntPtr) As IntPtr
 
     ''' <summary>
     ''' Win32 id of the standard arrow cursor.
     ''' </summary>
     Private Const OCR_NORMAL = 32512
-    Public lngOldCursor As Long, lngNewCursor As Long
+    Public lngOldCursor As IntPtr, lngNewCursor As IntPtr
 
     ' THIS SUB SHOULD BE CALLED WHEN YOU WANT TO START USING AN ANI CURSOR
     '(BEST TO CALL THIS IN YOUR MDI FORM'S SUB MAIN)
     Public Sub StartAnimatedCursor(ByVal AniFilePath As String)
         ' CALL THIS SUB AND PASS THE FULL PATH TO THE .ANI FILE PLEASE, THIS
-        ' SUB WILL STORE THE CURRENT CURSOR IN THE LNGOLDCURSOR VARIABLE
+        ' SUB WILL STORE THE ARROW CURSOR IN THE LNGOLDCURSOR VARIABLE
         ' AND THEN LOAD A NEW CURSOR FROM THE FILE AND THEN SET THAT NEW
         ' CURSOR TO THE DEFAULT WINDOW CURSOR
-        lngOldCursor = CopyIcon(GetCursor())
+        lngOldCursor = CopyIcon(Cursors.Arrow.Handle)
         lngNewCursor = LoadCursorFromFile(AniFilePath)
         ' SetSystemCursor takes over the handle it is given, which is why the old cursor is kept
         ' as a copy.

@@ -50,8 +50,9 @@ Module modSound
         Dim exp As Exception
         Try
             ' The Ending handler is attached before the volume is set, and it is what makes the
-            ' track repeat. If the constructor fails, for example because the file is missing, the
-            ' slot keeps its previous value and the error is shown.
+            ' track repeat. A track already in the slot is stopped first. If the constructor fails,
+            ' for example because the file is missing, the slot stays empty and the error is shown.
+            EndMusic0()
             MusicObject0 = New Audio(SoundFilePath, True) : AddHandler MusicObject0.Ending, AddressOf MusicEnds0 : MusicObject0.Volume = CInt(Volume)
         Catch exp
             MessageBox.Show(exp.Message)
@@ -86,6 +87,7 @@ Module modSound
     Public Sub BackgroundMusic1(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndMusic1()
             MusicObject1 = New Audio(SoundFilePath, True) : AddHandler MusicObject1.Ending, AddressOf MusicEnds1 : MusicObject1.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
@@ -115,6 +117,7 @@ Module modSound
     Public Sub BackgroundMusic2(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndMusic2()
             MusicObject2 = New Audio(SoundFilePath, True) : AddHandler MusicObject2.Ending, AddressOf MusicEnds2 : MusicObject2.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
@@ -143,6 +146,7 @@ Module modSound
     Public Sub BackgroundMusic3(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndMusic3()
             MusicObject3 = New Audio(SoundFilePath, True) : AddHandler MusicObject3.Ending, AddressOf MusicEnds3 : MusicObject3.Volume = CInt(Volume)
         Catch exp
             MessageBox.Show(exp.Message)
@@ -172,6 +176,7 @@ Module modSound
     Public Sub BackgroundMusic4(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndMusic4()
             MusicObject4 = New Audio(SoundFilePath, True) : AddHandler MusicObject4.Ending, AddressOf MusicEnds4 : MusicObject4.Volume = CInt(Volume)
         Catch exp
             MessageBox.Show(exp.Message)
@@ -202,6 +207,7 @@ Module modSound
     Public Sub BackgroundMusic5(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndMusic5()
             MusicObject5 = New Audio(SoundFilePath, True) : AddHandler MusicObject5.Ending, AddressOf MusicEnds5 : MusicObject5.Volume = CInt(Volume)
         Catch exp
             MessageBox.Show(exp.Message)
@@ -232,6 +238,7 @@ Module modSound
     Public Sub BackgroundMusic6(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndMusic6()
             MusicObject6 = New Audio(SoundFilePath, True) : AddHandler MusicObject6.Ending, AddressOf MusicEnds6 : MusicObject6.Volume = CInt(Volume)
         Catch exp
             MessageBox.Show(exp.Message)
@@ -240,10 +247,7 @@ Module modSound
     Public Sub MusicEnds6(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exp As Exception
         Try
-            If (MusicObject6 Is Nothing) = False Then
-                MusicObject6.Dispose()
-                MusicObject6 = Nothing
-            End If
+            MusicObject6.CurrentPosition = CDbl(0)
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -266,6 +270,7 @@ Module modSound
     Public Sub BackgroundAmbience0(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndAmbience0()
             AmbienceObject0 = New Audio(SoundFilePath, True) : AddHandler AmbienceObject0.Ending, AddressOf AmbienceEnds0 : AmbienceObject0.Volume = CInt(Volume)
         Catch exp
             MessageBox.Show(exp.Message)
@@ -294,6 +299,7 @@ Module modSound
     Public Sub BackgroundAmbience1(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            EndAmbience1()
             AmbienceObject1 = New Audio(SoundFilePath, True) : AddHandler AmbienceObject1.Ending, AddressOf AmbienceEnds1 : AmbienceObject1.Volume = CInt(Volume)
         Catch exp
             MessageBox.Show(exp.Message)
@@ -303,7 +309,7 @@ Module modSound
     Public Sub AmbienceEnds1(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exp As Exception
         Try
-            AmbienceObject1.CurrentPosition = CDbl(1)
+            AmbienceObject1.CurrentPosition = CDbl(0)
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -329,6 +335,7 @@ Module modSound
         Try
             Dim SoundEffectObject As Audio
             SoundEffectObject = New Audio(SoundFilePath, True)
+            AddHandler SoundEffectObject.Ending, Sub(Effect As Object, Args As EventArgs) CType(Effect, Audio).Dispose()
             SoundEffectObject.Volume = Volume
             Do While SoundEffectObject.CurrentPosition = SoundEffectObject.Duration
                 'Sleep for the duration of the audio effect.
@@ -344,6 +351,7 @@ Module modSound
     Public Sub SoundEffect2(ByVal SoundFilePath As String, ByVal Volume As Integer)
         Dim exp As Exception
         Try
+            If (SoundEffectObject2 Is Nothing) = False Then SoundEffectObject2.Dispose()
             SoundEffectObject2 = New Audio(SoundFilePath, True) : SoundEffectObject2.Volume = Volume
             Do While SoundEffectObject2.CurrentPosition = SoundEffectObject2.Duration
                 'Sleep for the duration of the audio effect.

@@ -80,7 +80,26 @@ Public Class ControlTests
                                      End Sub))
         Assert.True(once.IsDisposed)
         Assert.DoesNotContain(once, Host.Controls.Cast(Of Control))
+        Dim pathFile As String = Path.GetTempFileName()
+        File.WriteAllText(pathFile, "5,6" & vbCrLf & "7,8" & vbCrLf)
+        Dim walker As New ctlAnim(folder, True, Nothing, pathFile)
+        Host.Controls.Add(walker)
+        Assert.Empty(MessagesShownBy(Sub()
+                                         For tick As Integer = 1 To 3
+                                             GameUi.Tick(walker.MoveCounter)
+                                         Next
+                                     End Sub))
+        Assert.Equal(New Point(5, 6), walker.Location)
         Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenBoxShowsTheSettingItLoadsWith()
+        FullScreenEnabled = True
+        Dim boxes As New ctlCheckBox()
+        Host.Controls.Add(boxes)
+        FullScreenEnabled = False
+        Assert.Equal(ColourOf(Global.LorlaLor.My.Resources.check_on), ColourOf(boxes.FullScreen.BackgroundImage))
     End Sub
 
     <Fact>
@@ -96,5 +115,26 @@ Public Class ControlTests
         Tick(banner.Popup)
         Assert.False(banner.Visible)
         Assert.False(banner.Popup.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SlidingBannerHoldsOnceThenLeavesOnTheSideAsked()
+        CanSlide = True
+        Dim banner As New ctlSlideMessage()
+        Host.Controls.Add(banner)
+        banner.NewMessage(Global.LorlaLor.My.Resources.smCorrect2, 4500, True)
+        Dim picture As PictureBox = banner.Controls.OfType(Of PictureBox)().Single()
+        For attempt As Integer = 1 To 100
+            If banner.ReturnSlider.Enabled Then Exit For
+            Tick(banner.Slider)
+        Next
+        Tick(banner.ReturnSlider)
+        Assert.False(banner.ReturnSlider.Enabled)
+        For attempt As Integer = 1 To 100
+            If Not banner.Visible Then Exit For
+            Tick(banner.Slider)
+        Next
+        Assert.False(banner.Visible)
+        Assert.True(picture.Left < 0)
     End Sub
 End Class
