@@ -20,7 +20,7 @@ Public Class frmArcadeFactPractice
 
     Dim HighRange As Long = 0
     Dim LowRange As Long = 1
-    Dim ExpectedAnswer As Int32 = 0
+    Dim ExpectedAnswer As Int64 = 0
 
     Public MyAnswer As String = Nothing
     Public ProblemInSession As Boolean = False
@@ -189,9 +189,8 @@ Public Class frmArcadeFactPractice
         Try
             'Add the completed task and the answer given to the SessionProblems array for record keeping
             SessionProblems.Add(Value2.Text & lblProblemType.Text & Value1.Text & "=" & txtAnswer.Text & "     ............................     " & SecondsPassed.ToString & " seconds to complete")
-            ' A text that IsNumeric accepts but Int64 parsing rejects goes to the Catch. In that
-            ' case strResponse keeps the value it had from the previous answer. The
-            ' SessionProblems line above is already written by then.
+            ' A text that IsNumeric accepts but Int64 parsing rejects goes to the Catch, which
+            ' counts it as incorrect. The SessionProblems line above is already written by then.
             If System.Convert.ToInt64(txtAnswer.Text) = ExpectedAnswer Then
                 strResponse = "Correct"
                 ResponseArrayCorrect.Add(Value2.Text & lblProblemType.Text & Value1.Text & "=" & txtAnswer.Text & "     ............................     " & SecondsPassed.ToString & " seconds to complete")
@@ -201,6 +200,7 @@ Public Class frmArcadeFactPractice
             End If
         Catch ex As Exception
             MessageBox.Show("Public Sub CheckAnswer() : [ " & ex.Message & " ]")
+            strResponse = "Incorrect"
         End Try
         ' The per-problem time restarts after all record lines for this answer are written.
         SecondsPassed = 0
@@ -280,11 +280,13 @@ Public Class frmArcadeFactPractice
     Private Sub btnGo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGo.Click
         If Input.Text = "" Then
             Input.Select()
-        ElseIf Input2.Text = "" Then
+        ElseIf Not Integer.TryParse(Input2.Text, Nothing) Then
             Input2.Select()
+        ElseIf Not (CtlCheckBoxProbs1.Addition Or CtlCheckBoxProbs1.Subtraction Or CtlCheckBoxProbs1.Multiplication) Then
+            CtlCheckBoxProbs1.Select()
         Else
-            ' Both fields must be filled in before starting. The first problem appears on the
-            ' first timer tick, not immediately.
+            ' A name, a whole top number and at least one problem type are needed before
+            ' starting. The first problem appears on the first timer tick, not immediately.
             MyName = Input.Text
             NextTimer.Enabled = True
             InfoPanel.Visible = False
@@ -295,7 +297,7 @@ Public Class frmArcadeFactPractice
         Dim strFileName As String = Nothing
         strFileName = "\Name_" & Input.Text.ToString & "_Age_Unknown_Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
         ' The Double division is rounded to two places, so 7 out of 9 gives 77.78.
-        Dim Temp As String = CorrectAnswers & " out of  " & TotalAnswers & " correct." & Math.Round(((CorrectAnswers / TotalAnswers) * 100), 2) & "% correct."
+        Dim Temp As String = CorrectAnswers & " out of  " & TotalAnswers & " correct." & Math.Round(((CorrectAnswers / Math.Max(TotalAnswers, 1)) * 100), 2) & "% correct."
         SaveToFile(Temp, strFileName)
         ' The counters are cleared only after the report text has been built from them.
         TotalAnswers = 0

@@ -542,6 +542,7 @@ Public Class frmArcadeTestChallenge
                                 Case 2
                                     Value3.Visible = False
                                 Case 3
+                                    Value3.Visible = True
                                     Value3.Text = RandomNumber(HighRange, LowRange)
                                 Case 4
                                     'Do nothing here - just to surpress rarely condition
@@ -556,6 +557,7 @@ Public Class frmArcadeTestChallenge
                                 Case 2
                                     Value3.Visible = False
                                 Case 3
+                                    Value3.Visible = True
                                     Value3.Text = RandomNumber(HighRange, LowRange)
                                 Case 4
                                     'Do nothing here - just to surpress rarely condition
@@ -570,6 +572,7 @@ Public Class frmArcadeTestChallenge
                                 Case 2
                                     Value3.Visible = False
                                 Case 3
+                                    Value3.Visible = True
                                     Value3.Text = RandomNumber(HighRange, LowRange)
                                 Case 4
                                     'Do nothing here - just to surpress rarely condition
@@ -584,6 +587,7 @@ Public Class frmArcadeTestChallenge
                                 Case 2
                                     Value3.Visible = False
                                 Case 3
+                                    Value3.Visible = True
                                     Value3.Text = RandomNumber(HighRange, LowRange)
                                 Case 4
                                     'Do nothing here - just to surpress rarely condition
@@ -644,8 +648,9 @@ Public Class frmArcadeTestChallenge
                 Case 3 'multiplication
                     lblProblemType.Text = "x"
                     CurrentLevelToUse = 2
-                    ' LowRange is a field, so this 0 stays in place for every later problem on
-                    ' this form, including addition and subtraction.
+                    Value3.Visible = False
+                    ' LowRange is a field, so it goes back to 1 once both factors are drawn, for the
+                    ' addition and subtraction problems after this one.
                     LowRange = 0
                     Select Case DifficultyLevel
 
@@ -666,6 +671,7 @@ Public Class frmArcadeTestChallenge
                     Value1.Text = RandomNumber(HighRange, LowRange)
                     Threading.Thread.Sleep(100)
                     Value2.Text = RandomNumber(HighRange, LowRange)
+                    LowRange = 1
 
                     'Build ExpectedAnswer
 
@@ -761,6 +767,7 @@ Public Class frmArcadeTestChallenge
             End If
         Catch ex As Exception
             MessageBox.Show("Public Sub CheckAnswer() : [ " & ex.Message & " ]")
+            strResponse = "Incorrect"
         End Try
 
         'Reset the Seconds Passed

@@ -23,7 +23,7 @@ Public Class frmArcadeTimedChallenge
     Public StageTracker As Short = Nothing
     Dim HighRange As Long = Nothing 'For Random List of Problem Values
     Dim LowRange As Long = 1 'For Random List of Problem Values
-    Dim ExpectedAnswer As Integer = Nothing
+    Dim ExpectedAnswer As Long = Nothing
     Public MyAnswer As String = Nothing
     Public ProblemInSession As Boolean = Nothing
     Dim Numbers As Int32 = Nothing
@@ -111,7 +111,7 @@ Public Class frmArcadeTimedChallenge
         MyFileName = "\Name_" & Input.Text.ToString & "_Age_Unknown_Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
         ' VB "/" divides as floating point. For example, 7 out of 9 gives 77.777..., which rounds
         ' to 77.78.
-        SaveToFile(CorrectAnswers & " out of  " & TotalAnswers & " correct." & Round(((CorrectAnswers / TotalAnswers) * 100), 2) & "% correct.", MyFileName)
+        SaveToFile(CorrectAnswers & " out of  " & TotalAnswers & " correct." & Round(((CorrectAnswers / Math.Max(TotalAnswers, 1)) * 100), 2) & "% correct.", MyFileName)
         TotalAnswers = Nothing
         CorrectAnswers = Nothing
         IncorrectAnswers = Nothing
@@ -167,8 +167,8 @@ Public Class frmArcadeTimedChallenge
         Do
             'Get problem type
             MyMathType = RandomNumber(4, 1)
-            ' Input2 must hold an integer, because this conversion is outside the Try. btnGo only
-            ' checks that the box is not empty. HighRange is one above the top number entered.
+            ' Input2 must hold an integer, because this conversion is outside the Try; btnGo checks
+            ' that it does. HighRange is one above the top number entered.
             HighRange = Convert.ToInt32(Input2.Text) + 1
 
             Try
@@ -289,6 +289,7 @@ Public Class frmArcadeTimedChallenge
 
         Catch ex As Exception
             MessageBox.Show("Public Sub CheckAnswer() : [ " & ex.Message & " ]")
+            strResponse = "Incorrect"
 
         End Try
 
@@ -426,12 +427,15 @@ Public Class frmArcadeTimedChallenge
         If Input.Text = "" Then
             Input.Select()
 
-        ElseIf Input2.Text = "" Then
+        ElseIf Not Integer.TryParse(Input2.Text, Nothing) Then
             Input2.Select()
 
+        ElseIf Not (CtlCheckBoxProbs1.Addition Or CtlCheckBoxProbs1.Subtraction Or CtlCheckBoxProbs1.Multiplication) Then
+            CtlCheckBoxProbs1.Select()
+
         Else
-            ' The first problem comes from NextTimer, 1.5 seconds after Go is pressed. Both the
-            ' name and the top number must be filled in first.
+            ' The first problem comes from NextTimer, 1.5 seconds after Go is pressed. The name,
+            ' a whole top number and at least one problem type must be given first.
             MyName = Input.Text
             CtlTime1.StartTime()
             CtlTime1.Visible = True
@@ -464,7 +468,7 @@ Public Class frmArcadeTimedChallenge
         ' Going back saves and opens the report just as when time runs out, so leaving early still
         ' records the session.
         MyFileName = "\Name_" & Input.Text.ToString & "_Age_Unknown_Date_" & Now.Month & "_" & Now.Day & "_" & Now.Year & "_Time_" & Now.Hour & "_" & Now.Minute & "_" & Now.Second & ".html"
-        SaveToFile(CorrectAnswers & " out of  " & TotalAnswers & " correct." & Round(((CorrectAnswers / TotalAnswers) * 100), 2) & "% correct.", MyFileName)
+        SaveToFile(CorrectAnswers & " out of  " & TotalAnswers & " correct." & Round(((CorrectAnswers / Math.Max(TotalAnswers, 1)) * 100), 2) & "% correct.", MyFileName)
         TotalAnswers = Nothing
         CorrectAnswers = Nothing
         IncorrectAnswers = Nothing

@@ -20,8 +20,8 @@ Public Class frmArcadeVersus
     Public StageTracker As Int16 = 0
     Private HighRange As Long = 0
     Private LowRange As Long = 1
-    Private ExpectedAnswer As Integer = 0
-    Private ExpectedAnswer2 As Integer = 0
+    Private ExpectedAnswer As Long = 0
+    Private ExpectedAnswer2 As Long = 0
     Public MyAnswer As String = Nothing
     Public MyAnswer2 As String = Nothing
     Public ProblemInSession As Boolean = False
@@ -128,7 +128,7 @@ Public Class frmArcadeVersus
 
                     If Me.Value2.Text = Me.Value1.Text Then
                         Check = RandomNumber(10, 1)
-                        If Check >= 1 <= 7 Then
+                        If Check >= 1 And Check <= 7 Then
                             'NOT ALLOWED.
                             Me.Value2.Text = RandomNumber(HighRange, LowRange)
                         End If
@@ -170,8 +170,6 @@ Public Class frmArcadeVersus
 
                     Me.Value2.Text = RandomNumber(HighRange, LowRange) '        Second Value.
 
-                    ' ExpectedAnswer is an Integer, so a product above 2,147,483,647 (both values
-                    ' near 50,000) overflows on assignment and lands in the Catch.
                     Me.ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) * Convert.ToInt64(Me.Value1.Text)
 
             End Select
@@ -219,7 +217,7 @@ Public Class frmArcadeVersus
 
                     If Me.Value2a.Text = Me.Value1a.Text Then
                         Check = RandomNumber(10, 1)
-                        If Check >= 1 <= 7 Then
+                        If Check >= 1 And Check <= 7 Then
                             'NOT ALLOWED.
                             Me.Value2a.Text = RandomNumber(HighRange, LowRange)
                         End If
@@ -295,6 +293,7 @@ Public Class frmArcadeVersus
 
         Catch ex As Exception
             MessageBox.Show("Public Sub CheckAnswer() : [ " & ex.Message & " ]")
+            strResponse = "Incorrect"
         End Try
 
         SecondsPassed = 0
@@ -587,14 +586,18 @@ Public Class frmArcadeVersus
     End Sub
 
     Private Sub btnGo_Click(sender As System.Object, e As System.EventArgs) Handles btnGo.Click
-        ' Only emptiness is checked here. Input2 is later read with Convert.ToInt32 in every
-        ' round.
+        ' Input2 is later read with Convert.ToInt32 in every round, so it must hold a whole
+        ' number, and a round needs at least one problem type ticked.
         If Input.Text = "" Then
             Input.Select()
             Exit Sub
         End If
-        If Input2.Text = "" Then
+        If Not Integer.TryParse(Input2.Text, Nothing) Then
             Input2.Select()
+            Exit Sub
+        End If
+        If Not (CtlCheckBoxProbs1.Addition Or CtlCheckBoxProbs1.Subtraction Or CtlCheckBoxProbs1.Multiplication) Then
+            CtlCheckBoxProbs1.Select()
             Exit Sub
         End If
         MyName = Input.Text

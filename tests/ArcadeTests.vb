@@ -41,14 +41,21 @@ Public Class ArcadeTests
     End Sub
 
     <Fact>
-    Public Sub FactPracticeGoWithoutNameStartsNothing()
-        ClickOn(Modes.FactPractice)
-        Dim practice As frmArcadeFactPractice = ShownForm(Of frmArcadeFactPractice)()
-        practice.Input2.Text = "9"
-        ClickOn(practice.btnGo)
-        Assert.Same(practice.Input, practice.ActiveControl)
-        Assert.False(practice.NextTimer.Enabled)
-        Assert.True(practice.InfoPanel.Visible)
+    Public Sub GoNeedsANameAWholeTopNumberAndATickedOperation()
+        For Each mode As String In {"FactPractice", "TimeChallenge", "Versus"}
+            Dim menu As New frmModeMenu()
+            menu.Show()
+            ClickOn(Part(menu, mode))
+            Dim session As Form = Application.OpenForms.Cast(Of Form)().Last(Function(shown) shown.Visible)
+            For Each entry As String() In {({"", "9", ""}), ({"Ann", "nine", ""}), ({"Ann", "9", ""}), ({"Ann", "9", "add"})}
+                Part(session, "Input").Text = entry(0)
+                Part(session, "Input2").Text = entry(1)
+                If entry(2) <> "" Then ClickOn(Part(session, entry(2)))
+                ClickOn(Part(session, "btnGo"))
+                Assert.Equal(entry(2) = "", Part(session, "InfoPanel").Visible)
+            Next
+            CloseAll()
+        Next
     End Sub
 
     <Fact>
@@ -60,8 +67,8 @@ Public Class ArcadeTests
             Assert.Equal("-", practice.lblProblemType.Text)
             Assert.InRange(CInt(practice.Value1.Text), 1, 7)
             Assert.InRange(CInt(practice.Value2.Text), 1, 7)
-            practice.txtAnswer.Text = CStr(ShownAnswer(practice, "Value1", "Value2", "lblProblemType") + If(problem = 5, 1, 0))
-            ClickOn(practice.btnDone)
+            practice.txtAnswer.Text = CStr(ShownAnswer(practice, "Value1", "Value2", "lblProblemType")) & If(problem = 5, ".5", "")
+            MessagesShownBy(Sub() ClickOn(practice.btnDone))
         Next
         Assert.Equal(4, CorrectAnswers)
         Assert.Equal(1, IncorrectAnswers)
@@ -92,12 +99,14 @@ Public Class ArcadeTests
         Tick(clock.Timer)
         Assert.Equal(599, clock.CurrentTotalSecond)
         Assert.Equal({0.0, 9.0, 5.0, 9.0}, {clock.MinuteTensValue, clock.MinuteOnesValue, clock.SecondTensValue, clock.SecondOnesValue})
-        Tick(challenge.NextTimer)
-        challenge.txtAnswer.Text = CStr(ShownAnswer(challenge, "Value1", "Value2", "lblProblemType"))
-        ClickOn(challenge.btnDone)
+        For Each fraction As String In {"", ".5"}
+            Tick(challenge.NextTimer)
+            challenge.txtAnswer.Text = CStr(ShownAnswer(challenge, "Value1", "Value2", "lblProblemType")) & fraction
+            MessagesShownBy(Sub() ClickOn(challenge.btnDone))
+        Next
         clock.MinuteTensValue = 0 : clock.MinuteOnesValue = 0 : clock.SecondTensValue = 0 : clock.SecondOnesValue = 0
         Tick(clock.Timer)
-        AssertReported(challenge, name, "1 out of  1 correct.100% correct.")
+        AssertReported(challenge, name, "1 out of  2 correct.50% correct.")
     End Sub
 
     <Fact>
@@ -118,11 +127,11 @@ Public Class ArcadeTests
                 Assert.Equal(1, TotalAnswers)
                 Assert.Equal(1, IncorrectAnswers)
             Else
-                race.txtAnswer2.Text = CStr(right)
-                ClickOn(race.btnDone)
+                race.txtAnswer2.Text = CStr(right) & If(answer = 20, ".5", "")
+                MessagesShownBy(Sub() ClickOn(race.btnDone))
             End If
         Next
         Tick(race.NextTimer)
-        AssertReported(race, name, "19 out of  20 correct.95% correct.")
+        AssertReported(race, name, "18 out of  20 correct.90% correct.")
     End Sub
 End Class
