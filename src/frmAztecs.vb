@@ -609,7 +609,7 @@ Public Class frmAztecs
 
                     If Me.Value2.Text = Me.Value1.Text Then
                         Dim Change As Int32 = RandomNumber(10, 1)
-                        If Change >= 1 <= 7 Then
+                        If Change >= 1 And Change <= 7 Then
                             Me.Value2.Text = RandomNumber(Me.HighRange, Me.LowRange)
                         End If
                     End If
@@ -682,6 +682,7 @@ Public Class frmAztecs
                     Me.Value1.Text = RandomNumber(Me.HighRange, Me.LowRange)
                     Threading.Thread.Sleep(100)
                     Me.Value2.Text = RandomNumber(Me.HighRange, Me.LowRange)
+                    LowRange = 1
                     ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) * Convert.ToInt64(Me.Value1.Text)
 
                 Case 4
@@ -749,6 +750,7 @@ Public Class frmAztecs
             End If
         Catch ex As Exception
             MessageBox.Show("Public Sub CheckAnswer() : [ " & ex.Message & " ]")
+            strResponse = "Incorrect"
         End Try
         SecondsPassed = 0
     End Sub

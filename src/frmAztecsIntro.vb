@@ -313,9 +313,8 @@ Public Class frmAztecsIntro
     Private Sub btnContinue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnContinue.Click
         Select Case CurrentStep
             Case 6
-                ' Only an empty box is ignored. Whitespace-only text passes this check and stores
-                ' an empty name after Trim.
-                If Input.Text <> "" Then
+                ' An empty or whitespace-only box is ignored.
+                If Input.Text.Trim <> "" Then
                     BigInputMessage.Visible = False
                     MyName = Input.Text.Trim
                     Input.Clear()
@@ -328,9 +327,10 @@ Public Class frmAztecsIntro
             Case 8
                 If Input.Text <> "" Then
                     BigInputMessage.Visible = False
-                    ' Non-numeric text clears the box and leaves CurrentStep at 8, so the age
-                    ' prompt is shown again.
-                    If Not IsNumeric(Input.Text.Trim) Then
+                    ' Text that is not a whole number an age can hold clears the box and leaves
+                    ' CurrentStep at 8, so the age prompt is shown again.
+                    If Not Short.TryParse(Input.Text.Trim, Nothing) Then
+                        BigInputMessage.Visible = True
                         Input.Text = Nothing
                         Input.Select()
                         Exit Sub
@@ -396,10 +396,11 @@ Public Class frmAztecsIntro
     End Function
 
     Private Sub Elsa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Elsa.Click, SliderMessage.Click, Mouth.Click, Me.Click
-        ' Steps 6 and 8 wait for the name and age, so a click must not restart the timer and skip
-        ' past the Input box.
+        ' Steps 6 and 8 wait for the name and age, and step 16 for the clue while the timer is off,
+        ' so a click must not restart the timer and skip past the Input box or the clue.
         If CurrentStep = 6 Then Exit Sub
         If CurrentStep = 8 Then Exit Sub
+        If CurrentStep = 16 And StepTimer.Enabled = False Then Exit Sub
         ' Disabling and re-enabling restarts the countdown, so the next step runs about 10 ms
         ' later instead of when the current interval would have run out.
         StepTimer.Enabled = False
@@ -414,6 +415,7 @@ Public Class frmAztecsIntro
     ''' </summary>
     Private Sub FadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadeIn.Tick
         Invalidate(True)
+        Dim LastFrame As Image = BackgroundImage
         Select Case FrameStep
             Case 1
                 BackgroundImage = New Bitmap(Environment.CurrentDirectory & "/Assets/Images/IntroFade/IntroFadeIn_1.jpg")
@@ -448,6 +450,7 @@ Public Class frmAztecsIntro
                 BackgroundImage = My.Resources.Aztec_Jungle_Road4_Scene
                 FadeIn.Enabled = False
         End Select
+        If LastFrame IsNot BackgroundImage AndAlso LastFrame IsNot Nothing Then LastFrame.Dispose()
 
 
         FrameStep += 1

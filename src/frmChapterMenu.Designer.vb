@@ -45,7 +45,7 @@ Partial Class frmChapterMenu
         'Chapter2
         '
         Me.Chapter2.BackColor = System.Drawing.Color.Transparent
-        Me.Chapter2.BackgroundImage = My.Resources.Resources.smCh2NA
+        Me.Chapter2.BackgroundImage = My.Resources.Resources.smCh2
         Me.Chapter2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.Chapter2.Location = New System.Drawing.Point(95, 192)
         Me.Chapter2.Name = "Chapter2"

@@ -690,9 +690,8 @@ Public Class frmEgypt
                     Me.lblProblemType.Text = "x"
                     Numbers = 2
                     Me.Value3.Visible = False
-                    ' LowRange is a field, and nothing here sets it back to 1. After the first
-                    ' multiplication problem, every later addition and subtraction problem in this
-                    ' form also draws from 0 upward.
+                    ' LowRange is a field, so it is set back to 1 once both factors are drawn, and
+                    ' later addition and subtraction problems still draw from 1 upward.
                     Me.LowRange = 0
                     Select Case DifficultyLevel
                         Case 0
@@ -712,6 +711,7 @@ Public Class frmEgypt
                     Me.Value1.Text = RandomNumber(HighRange, LowRange)
                     Threading.Thread.Sleep(100)
                     Me.Value2.Text = RandomNumber(HighRange, LowRange)
+                    Me.LowRange = 1
                     Me.ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) * Convert.ToInt64(Me.Value1.Text)
 
                 Case 4
@@ -760,7 +760,7 @@ Public Class frmEgypt
             End Select
 
             ' A non-numeric answer makes Convert.ToInt64 throw here. The catch shows a message
-            ' box, and SecondsPassed is still cleared after it.
+            ' box and counts the answer as incorrect, and SecondsPassed is still cleared after it.
             If Convert.ToInt64(Me.txtAnswer.Text) = Me.ExpectedAnswer Then
                 strResponse = "Correct"
                 Select Case Me.Numbers
@@ -783,6 +783,7 @@ Public Class frmEgypt
 
         Catch ex As Exception
             MessageBox.Show("Public Sub CheckAnswer() : [ " & ex.Message & " ]")
+            strResponse = "Incorrect"
         End Try
         ' SecondHand is stopped above and the count cleared here, so each problem's time starts at
         ' 0 when NewProblem enables the timer again.

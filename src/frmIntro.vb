@@ -380,8 +380,8 @@ Public Class frmIntro
 
             'Enter Name
             Case 6
-                ' An empty box leaves the step at 6 and keeps waiting.
-                If Input.Text = "" Then
+                ' An empty or whitespace-only box leaves the step at 6 and keeps waiting.
+                If Input.Text.Trim = "" Then
                 Else
                     Me.BigInputMessage.Visible = False
                     MyName = Input.Text.Trim
@@ -396,9 +396,10 @@ Public Class frmIntro
                 If Me.Input.Text = "" Then
                 Else
                     BigInputMessage.Visible = False
-                    ' Non-numeric text is cleared and the step stays at 8, so the player is asked
-                    ' again without the timer restarting.
-                    If IsNumeric(Input.Text.Trim) = False Then
+                    ' Text that is not a whole number an age can hold is cleared and the step stays
+                    ' at 8, so the player is asked again without the timer restarting.
+                    If Short.TryParse(Input.Text.Trim, Nothing) = False Then
+                        BigInputMessage.Visible = True
                         Me.Input.Text = Nothing
                         Me.Input.Select()
                     Else
@@ -484,6 +485,7 @@ Public Class frmIntro
     Private Sub FadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadeIn.Tick
 
         Me.Invalidate(True)
+        Dim LastFrame As Image = Me.BackgroundImage
         Select Case FrameStep
             'FadeIm1
             Case 1
@@ -516,6 +518,7 @@ Public Class frmIntro
                 Me.BackgroundImage = My.Resources.Aztec_Jungle_Road4_Scene
                 Me.FadeIn.Enabled = False
         End Select
+        If LastFrame IsNot Me.BackgroundImage AndAlso LastFrame IsNot Nothing Then LastFrame.Dispose()
 
         FrameStep += 1
 

@@ -240,6 +240,7 @@ Public Class frmStart
             CreditsImage.BackgroundImage = Nothing
             CreditsPanel.BackgroundImage = Nothing
             CreditsPanel.Location = New Point(1900, 1600)
+            CreditsImage.Visible = True
             EndMusic1()
             CreditsPanel.BackgroundImage = Nothing
             CreditsShowing = False

@@ -239,7 +239,8 @@ ControlStyles.AllPaintingInWmPaint, True)
                 Else
                     If US2AStep = 8 Then
                         US2AStep = 8
-                    Else
+                    ElseIf US2AStep <> 0 Then
+                        ' Step 0 ends the phone call and starts the flight, so it is never skipped.
                         US2AStep += 1
                     End If
                 End If
@@ -252,7 +253,7 @@ ControlStyles.AllPaintingInWmPaint, True)
                 Else
                     If A2EStep = 24 Then
                         A2EStep = 24
-                    Else
+                    ElseIf A2EStep <> 0 Then
                         A2EStep += 1
                     End If
                 End If

@@ -19,17 +19,17 @@ Public Class StoryTests
 
     ''' <summary>
     ''' Places the next hidden clue, finds it with the mouse, opens it and answers it, right or off
-    ''' by one.
+    ''' by one, or with a fraction after it.
     ''' </summary>
-    Private Sub AnswerNextClue(ByVal board As Form, Optional ByVal offBy As Integer = 0)
+    Private Sub AnswerNextClue(ByVal board As Form, Optional ByVal offBy As Integer = 0, Optional ByVal fraction As String = "")
         Tick(TimerOf(board, "NextTimer"))
         Dim clue As Control = Part(board, "Clue")
         Assert.False(clue.Visible)
         Hover(board, clue.Location + New Drawing.Size(clue.Width \ 2, clue.Height \ 2))
         Assert.True(clue.Visible)
         ClickOn(clue)
-        Part(board, "txtAnswer").Text = CStr(ShownAnswer(board, "Value1", "Value2", "lblProblemType", "Value3") + offBy)
-        ClickOn(Part(board, "btnDone"))
+        Part(board, "txtAnswer").Text = CStr(ShownAnswer(board, "Value1", "Value2", "lblProblemType", "Value3") + offBy) & fraction
+        MessagesShownBy(Sub() ClickOn(Part(board, "btnDone")))
     End Sub
 
     ''' <summary>Once the stage's clues are found, fades out to the next area and back in.</summary>
@@ -47,9 +47,9 @@ Public Class StoryTests
     End Sub
 
     ''' <summary>Plays every area of a board in the code's quick mode, one clue an area.</summary>
-    Private Sub PlayThrough(ByVal board As Form)
+    Private Sub PlayThrough(ByVal board As Form, Optional ByVal firstArea As Integer = 0)
         board.Show()
-        For area As Integer = 0 To 8
+        For area As Integer = firstArea To 8
             AnswerNextClue(board)
             MoveToNextArea(board)
         Next
@@ -63,6 +63,7 @@ Public Class StoryTests
         ClickOn(modes.StoryMode)
         Dim chapters As frmChapterMenu = ShownForm(Of frmChapterMenu)()
         Assert.NotNull(chapters)
+        Assert.Equal(CType(Global.LorlaLor.My.Resources.smCh2, Drawing.Bitmap).GetPixel(2, 2), CType(chapters.Chapter2.BackgroundImage, Drawing.Bitmap).GetPixel(2, 2))
         ClickOn(chapters.Chapter1)
         Assert.True(ShownForm(Of frmTravel)().UStoAztec.Enabled)
         CloseAll()
@@ -103,7 +104,7 @@ Public Class StoryTests
         Do Until intro.Input.Visible
             Tick(intro.StepTimer)
         Loop
-        intro.Input.Text = "eight"
+        intro.Input.Text = "99999"
         ClickOn(intro.btnContinue)
         Assert.Equal("", intro.Input.Text)
         Assert.True(intro.Input.Visible)
@@ -113,6 +114,8 @@ Public Class StoryTests
         Do Until intro.Clue.Visible AndAlso Not intro.StepTimer.Enabled
             Tick(intro.StepTimer)
         Loop
+        ClickOn(intro.Elsa)
+        Assert.False(intro.StepTimer.Enabled)
         ClickOn(intro.Clue)
         Do Until intro.IsDisposed
             Tick(intro.StepTimer)
@@ -131,20 +134,21 @@ Public Class StoryTests
             Assert.Equal(problem, board.CtlclueCounter.GoldCount)
         Next
         Assert.True(board.CtlGoldCounter.GoldCount > 5 + 5)
+        AnswerNextClue(board, fraction:=".5")
         AnswerNextClue(board, offBy:=1)
-        Assert.Equal(1, IncorrectAnswers)
+        Assert.Equal(2, IncorrectAnswers)
         Assert.Equal(6, board.StageTracker)
         Tick(board.NextTimer)
         Hover(board, board.Clue.Location + New Drawing.Size(5, 5))
         ClickOn(board.Clue)
         board.txtAnswer.Text = ""
         ClickOn(board.btnDone)
-        Assert.Equal(7, TotalAnswers)
+        Assert.Equal(8, TotalAnswers)
         Assert.True(board.PanelProblem.Visible)
     End Sub
 
     <Fact>
-    Public Sub AMultiplicationAfterAThreeNumberAdditionHidesTheThirdNumber()
+    Public Sub AMultiplicationHidesTheThirdNumberAndLeavesLaterNumbersAboveZero()
         For Each board As Form In New Form() {New frmAztecs(), New frmEgypt()}
             board.Show()
             Dim thirdWasShown As Boolean = False
@@ -155,6 +159,10 @@ Public Class StoryTests
             Next
             Assert.True(thirdWasShown AndAlso Part(board, "lblProblemType").Text = "x", "No multiplication followed a three-number addition.")
             Assert.False(Part(board, "Value3").Visible)
+            For problem As Integer = 1 To 40
+                CObj(board).NewProblem(board, DifficultyLevel:=1)
+                Assert.InRange(Math.Min(CInt(Part(board, "Value1").Text), CInt(Part(board, "Value2").Text)), 1, 15)
+            Next
         Next
     End Sub
 
@@ -181,11 +189,14 @@ Public Class StoryTests
         Dim board As New frmEgypt With {.MyDifficulty = 1982}
         board.Show()
         AnswerNextClue(board, offBy:=1)
-        PlayThrough(board)
+        AnswerNextClue(board)
+        MoveToNextArea(board)
+        AnswerNextClue(board, fraction:=".5")
+        PlayThrough(board, firstArea:=1)
         Dim results As frmResults = ShownForm(Of frmResults)()
         Dim report As String = ReportOf(MyName)
         Assert.Contains("Name: " & MyName, report)
-        Assert.Contains("9 out of  10 correct.90% correct.", report)
+        Assert.Contains("9 out of  11 correct.81.82% correct.", report)
         For Each list As String In {"ALL PROBLEMS", "CORRECT PROBLEMS", "INCORRECT PROBLEMS"}
             Assert.Matches(list & "</font></b><br>\d+[-+x]\d+=\d+ ", report)
         Next
