@@ -9,7 +9,6 @@ Imports System.Runtime.InteropServices
 Module modCursor
     Private Declare Function LoadCursorFromFile Lib "user32" Alias "LoadCursorFromFileA" (ByVal lpFileName As String) As IntPtr
     Private Declare Function SetSystemCursor Lib "user32" (ByVal hcur As IntPtr, ByVal id As Integer) As Integer
-    Private Declare Function GetCursor Lib "user32" () As IntPtr
     Private Declare Function CopyIcon Lib "user32" (ByVal hcur As IntPtr) As IntPtr
 
     ''' <summary>

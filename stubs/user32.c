@@ -6,7 +6,6 @@
 intptr_t LoadCursorFromFile(const char *fileName) { return 0; }
 intptr_t LoadCursorFromFileA(const char *fileName) { return 0; }
 int32_t SetSystemCursor(intptr_t cursor, int32_t id) { return 0; }
-intptr_t GetCursor(void) { return 0; }
 intptr_t CopyIcon(intptr_t icon) { return 0; }
 void ReleaseCapture(void) { }
 void SendMessageA(int32_t window, int32_t message, int32_t wParam, int32_t lParam) { }

@@ -72,23 +72,18 @@ Public Class ControlTests
         Assert.Equal(colours.Select(Function(c) c.ToArgb()).OrderBy(Function(c) c), shown.Take(3).Select(Function(c) c.ToArgb()).OrderBy(Function(c) c))
         Assert.Equal(shown(0), shown(3))
         Dim once As New ctlAnim(folder, False)
-        Host.Controls.Add(once)
+        Dim pathFile As String = Path.GetTempFileName()
+        File.WriteAllText(pathFile, "5,6" & vbCrLf & "7,8" & vbCrLf)
+        Dim walker As New ctlAnim(folder, True, Nothing, pathFile)
+        Host.Controls.AddRange({once, walker})
         Assert.Empty(MessagesShownBy(Sub()
                                          For tick As Integer = 1 To 3
                                              GameUi.Tick(once.FrameCounter)
+                                             GameUi.Tick(walker.MoveCounter)
                                          Next
                                      End Sub))
         Assert.True(once.IsDisposed)
         Assert.DoesNotContain(once, Host.Controls.Cast(Of Control))
-        Dim pathFile As String = Path.GetTempFileName()
-        File.WriteAllText(pathFile, "5,6" & vbCrLf & "7,8" & vbCrLf)
-        Dim walker As New ctlAnim(folder, True, Nothing, pathFile)
-        Host.Controls.Add(walker)
-        Assert.Empty(MessagesShownBy(Sub()
-                                         For tick As Integer = 1 To 3
-                                             GameUi.Tick(walker.MoveCounter)
-                                         Next
-                                     End Sub))
         Assert.Equal(New Point(5, 6), walker.Location)
         Directory.Delete(folder, True)
     End Sub
