@@ -11,7 +11,7 @@ Public Class ctlAnim
     Private Declare Sub ReleaseCapture Lib "user32" ()
     Private Declare Sub SendMessage Lib "user32" Alias "SendMessageA" (ByVal hWnd As Integer, ByVal wMsg As Integer, _
                                                   ByVal wParam As Integer, ByVal lParam As Integer)
-    Private Declare Function SetWin0dowPos Lib "user32" _
+    Private Declare Function SetWindowPos Lib "user32" _
                              (ByVal hWnd As Long, _
                               ByVal hWndInsertAfter As Long, _
                               ByVal X As Long, _

@@ -46,7 +46,6 @@ Public Class ctlCounter
         ' keeps its previous image. -5 widens the control to 70 pixels, sets Ones to 5 and leaves
         ' Tens unchanged.
         StrIn = Count.ToString
-        StrIn.ToCharArray()
         Dim CountWidth As Integer
         ' Each digit picture is 35 pixels wide in the designer, so the control's width is exactly
         ' the visible digits side by side. For 305 that is 3 * 35 = 105 pixels; for 1234567 it is
@@ -106,16 +105,16 @@ Public Class ctlCounter
                 HundredThousands.Visible = False
                 Millions.Visible = False
                 ' Int16 is ample, since the counter never goes above seven or below zero.
-                Dim CounterSus As Int16 = 2
-                ' Each character is one digit, read from the most significant end. CounterSus
+                Dim Place As Int16 = 2
+                ' Each character is one digit, read from the most significant end. Place
                 ' starts at the digit count and drops by one per character, so it names the place
                 ' the current character belongs to: 2 for Tens, 1 for Ones. For 47, "4" lands in
                 ' Tens and "7" in Ones.
                 For Each Num As Char In StrIn
-                    ' A place with no matching branch is skipped. Because CounterSus always starts
+                    ' A place with no matching branch is skipped. Because Place always starts
                     ' at the string length, every character here has a branch, from the highest
                     ' place down to Ones.
-                    Select Case CounterSus
+                    Select Case Place
                         Case 2
                             ' Only the characters "0" to "9" pick an image. Any other character
                             ' leaves this place's current image in place.
@@ -168,7 +167,7 @@ Public Class ctlCounter
                     ' The decrement must come after the place is filled. If it ran first, every
                     ' digit would shift one place to the right and the most significant digit
                     ' would be lost.
-                    CounterSus = CounterSus - 1
+                    Place = Place - 1
                 Next
             ' Three digits fill Hundreds, Tens and Ones in that order. For 305, "3" goes to
             ' Hundreds, "0" to Tens and "5" to Ones.
@@ -181,9 +180,9 @@ Public Class ctlCounter
                 HundredThousands.Visible = False
                 Millions.Visible = False
                 ' Starts at 3 so the first character, the hundreds digit, lands in Hundreds.
-                Dim CounterSus As Int16 = 3
+                Dim Place As Int16 = 3
                 For Each Num As Char In StrIn
-                    Select Case CounterSus
+                    Select Case Place
                         Case 3
                             Select Case Num
                                 Case "0"
@@ -254,7 +253,7 @@ Public Class ctlCounter
                                     Ones.BackgroundImage = My.Resources.Resources.New9
                             End Select
                     End Select
-                    CounterSus = CounterSus - 1
+                    Place = Place - 1
                 Next
             ' Four digits add Thousands as the leftmost visible place.
             Case 4
@@ -266,9 +265,9 @@ Public Class ctlCounter
                 HundredThousands.Visible = False
                 Millions.Visible = False
                 ' Starts at 4 so the leading character fills Thousands and the last fills Ones.
-                Dim CounterSus As Int16 = 4
+                Dim Place As Int16 = 4
                 For Each Num As Char In StrIn
-                    Select Case CounterSus
+                    Select Case Place
                         Case 4
                             Select Case Num
                                 Case "0"
@@ -362,7 +361,7 @@ Public Class ctlCounter
                                     Ones.BackgroundImage = My.Resources.Resources.New9
                             End Select
                     End Select
-                    CounterSus = CounterSus - 1
+                    Place = Place - 1
                 Next
             ' Five digits add TenThousands. For 40213 the places from left to right are 4, 0, 2,
             ' 1, 3.
@@ -375,9 +374,9 @@ Public Class ctlCounter
                 HundredThousands.Visible = False
                 Millions.Visible = False
                 ' Starts at 5 so the first character lands in TenThousands.
-                Dim CounterSus As Int16 = 5
+                Dim Place As Int16 = 5
                 For Each Num As Char In StrIn
-                    Select Case CounterSus
+                    Select Case Place
                         Case 5
                             Select Case Num
                                 Case "0"
@@ -494,7 +493,7 @@ Public Class ctlCounter
                                     Ones.BackgroundImage = My.Resources.Resources.New9
                             End Select
                     End Select
-                    CounterSus = CounterSus - 1
+                    Place = Place - 1
                 Next
             ' Six digits show everything except Millions.
             Case 6
@@ -506,9 +505,9 @@ Public Class ctlCounter
                 HundredThousands.Visible = True
                 Millions.Visible = False
                 ' Starts at 6 so the first character lands in HundredThousands.
-                Dim CounterSus As Int16 = 6
+                Dim Place As Int16 = 6
                 For Each Num As Char In StrIn
-                    Select Case CounterSus
+                    Select Case Place
                         Case 6
                             Select Case Num
                                 Case "0"
@@ -648,7 +647,7 @@ Public Class ctlCounter
                                     Ones.BackgroundImage = My.Resources.Resources.New9
                             End Select
                     End Select
-                    CounterSus = CounterSus - 1
+                    Place = Place - 1
                 Next
             ' Seven digits use every picture, so 9999999 is the largest value this control can
             ' show in full.
@@ -661,9 +660,9 @@ Public Class ctlCounter
                 HundredThousands.Visible = True
                 Millions.Visible = True
                 ' Starts at 7 so the first character lands in Millions and the seventh in Ones.
-                Dim CounterSus As Int16 = 7
+                Dim Place As Int16 = 7
                 For Each Num As Char In StrIn
-                    Select Case CounterSus
+                    Select Case Place
                         Case 7
                             Select Case Num
                                 Case "0"
@@ -826,7 +825,7 @@ Public Class ctlCounter
                                     Ones.BackgroundImage = My.Resources.Resources.New9
                             End Select
                     End Select
-                    CounterSus = CounterSus - 1
+                    Place = Place - 1
                 Next
             ' Values of eight or more characters land here and change no picture or visibility.
             ' The width has already been set above, so 12345678 makes the control 8 * 35 = 280

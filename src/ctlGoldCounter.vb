@@ -42,7 +42,6 @@ Public Class ctlGoldCounter
         ' For a total of zero or more, the text holds only the characters 0 to 9, most significant
         ' first, one character per digit slot.
         newGoldText = GoldCount.ToString
-        newGoldText.ToCharArray()
         ' Count here is the LINQ count of the string's characters. Each digit slot is 35 pixels
         ' wide, so a total of 4520 gives 4 characters and 140 pixels.
         WidthChange = newGoldText.Count * 35

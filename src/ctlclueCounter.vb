@@ -12,7 +12,7 @@ Public Class ctlclueCounter
     ''' public field, so code outside this class can change it without the images changing. Only
     ''' UpdateClueCount keeps the field and the picture in step.
     ''' </summary>
-    Public GoldCount As Integer = 0
+    Public ClueCount As Integer = 0
     ''' <summary>
     ''' Runs the designer setup first, then turns on buffered painting for the control as a whole.
     ''' </summary>
@@ -43,18 +43,16 @@ Public Class ctlclueCounter
     ''' is only read here, so the caller's variable keeps its value even though it is passed ByRef.
     ''' </summary>
     Public Sub UpdateClueCount(ByRef NewAmt As Integer)
-        ' The new amount is stored before the layout is worked out, so GoldCount changes even if
+        ' The new amount is stored before the layout is worked out, so ClueCount changes even if
         ' no Case below matches.
-        GoldCount = NewAmt
+        ClueCount = NewAmt
         Dim StrCount As String
-        Dim StrChars() As Char
         Dim StrLength As Integer
         Dim x As Int16
         ' For a non-negative Integer, ToString gives plain digits with no group separators. So
         ' each character maps to one place, with the most significant digit first. Zero gives "0",
         ' which is one character and shows a single digit.
-        StrCount = GoldCount.ToString
-        StrChars = StrCount.ToCharArray
+        StrCount = ClueCount.ToString
         ' Count on a String counts its characters, the same number as its Length.
         StrLength = StrCount.Count
         ' Each digit box is 35 pixels wide. For example, 1234 has 4 characters, giving 4 * 35 =

@@ -131,7 +131,7 @@ Public Class StoryTests
             AnswerNextClue(board)
             Assert.Equal(problem, board.StageTracker)
             Assert.Equal(problem, CorrectAnswers)
-            Assert.Equal(problem, board.CtlclueCounter.GoldCount)
+            Assert.Equal(problem, board.CtlclueCounter.ClueCount)
         Next
         Assert.True(board.CtlGoldCounter.GoldCount > 5 + 5)
         AnswerNextClue(board, fraction:=".5")
