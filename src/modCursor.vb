@@ -15,27 +15,27 @@ Module modCursor
     ''' Win32 id of the standard arrow cursor.
     ''' </summary>
     Private Const OCR_NORMAL = 32512
-    Public lngOldCursor As IntPtr, lngNewCursor As IntPtr
+    Public OldCursor As IntPtr, NewCursor As IntPtr
 
     ' THIS SUB SHOULD BE CALLED WHEN YOU WANT TO START USING AN ANI CURSOR
     '(BEST TO CALL THIS IN YOUR MDI FORM'S SUB MAIN)
     Public Sub StartAnimatedCursor(ByVal AniFilePath As String)
         ' CALL THIS SUB AND PASS THE FULL PATH TO THE .ANI FILE PLEASE, THIS
-        ' SUB WILL STORE THE ARROW CURSOR IN THE LNGOLDCURSOR VARIABLE
+        ' SUB WILL STORE THE ARROW CURSOR IN THE OLDCURSOR VARIABLE
         ' AND THEN LOAD A NEW CURSOR FROM THE FILE AND THEN SET THAT NEW
         ' CURSOR TO THE DEFAULT WINDOW CURSOR
-        lngOldCursor = CopyIcon(Cursors.Arrow.Handle)
-        lngNewCursor = LoadCursorFromFile(AniFilePath)
+        OldCursor = CopyIcon(Cursors.Arrow.Handle)
+        NewCursor = LoadCursorFromFile(AniFilePath)
         ' SetSystemCursor takes over the handle it is given, which is why the old cursor is kept
         ' as a copy.
-        SetSystemCursor(lngNewCursor, OCR_NORMAL)
+        SetSystemCursor(NewCursor, OCR_NORMAL)
     End Sub
 
     ' THIS SUB SHOULD BE CALLED WHEN YOU ARE DONE USING AN ANI CURSOR
     '(CALL THIS FROM THE MDI FORM OR FROM YOUR SPLASH SCREEN WHEN YOUR APP EXITS)
     Public Sub RestoreLastCursor()
-        ' This hands lngOldCursor to the system, so each StartAnimatedCursor pairs with one
+        ' This hands OldCursor to the system, so each StartAnimatedCursor pairs with one
         ' restore.
-        SetSystemCursor(lngOldCursor, OCR_NORMAL)
+        SetSystemCursor(OldCursor, OCR_NORMAL)
     End Sub
 End Module

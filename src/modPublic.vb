@@ -172,11 +172,11 @@ Module modPublic
     ''' Nothing. Their paths depend on the current directory at the moment the module is first used.
     ''' </summary>
     Public Function CustomCursor(ByRef CursorFile As String) As Cursor
-        Dim bmCursor As IntPtr
+        Dim CursorHandle As IntPtr
         Dim cstAnyCustomCursor As Cursor = Nothing
-        bmCursor = LoadCursorFromFile(CursorFile)
-        If Not bmCursor.Equals(IntPtr.Zero) Then
-            cstAnyCustomCursor = New Cursor(bmCursor)
+        CursorHandle = LoadCursorFromFile(CursorFile)
+        If Not CursorHandle.Equals(IntPtr.Zero) Then
+            cstAnyCustomCursor = New Cursor(CursorHandle)
         End If
         Return cstAnyCustomCursor
     End Function
@@ -184,7 +184,6 @@ Module modPublic
     Public Function MagnifyingGlassIconLarge() As Cursor
         Dim MyCursor As Bitmap = New Bitmap(System.Environment.CurrentDirectory & "\Assets\Cursors\Magnifying-Glass-icon.png")
         Dim MyGraphic As Graphics = Graphics.FromImage(MyCursor)
-        Dim glass As Cursor = Nothing
         MyGraphic.FillRectangle(Brushes.Transparent, 0, 0, MyCursor.Width, MyCursor.Height)
         MyGraphic.DrawEllipse(Pens.Red, 10, 10, 40, 40)
         MyGraphic.DrawEllipse(Pens.Red, 0, 0, 60, 60)
@@ -192,9 +191,7 @@ Module modPublic
         ' The outer ellipses are drawn from 0,0 with diameters 60 and 40. The small ones at 25,25
         ' and 30,30 mark the middle of that 60-pixel circle.
         MyGraphic.DrawEllipse(Pens.Red, 25, 25, 10, 10) '* This line determines the center point of the cursor. *
-        Dim bmp = MyCursor.GetHicon
-        glass = New Cursor(bmp)
-        Return glass
+        Return New Cursor(MyCursor.GetHicon)
     End Function
 
 #Region "Reports"
@@ -205,7 +202,7 @@ Module modPublic
     ''' </summary>
     Public Sub SaveToFile(ByRef strData As String, ByRef FullPath As String)
 
-        Dim FilePath As String
+        Dim ReportHtml As String
         'start and end time to help determine elapsed time.
         Dim endTime As DateTime = DateTime.Now
         ' TimeStart must be set before this runs. Hours drops whole days, and the parts are not
@@ -222,29 +219,29 @@ Module modPublic
         Dim strStarttime() As String = TimeStart.TimeOfDay.ToString.Split(".")
         Dim strEndtime() As String = endTime.TimeOfDay.ToString.Split(".")
 
-        FilePath = "<html><br><br><b><font size=""7"">Math Adventures - Report</font></b><br><b><font size=""6"">Name: " & MyName & "  -  Age: " & MyAge.ToString & "</font><br><font size=""5"">Start Time: " & strStarttime(0) & " - End Time:" & strEndtime(0) & " - Elapsed Time:" & ElapsedTime & "</font></b>"
+        ReportHtml = "<html><br><br><b><font size=""7"">Math Adventures - Report</font></b><br><b><font size=""6"">Name: " & MyName & "  -  Age: " & MyAge.ToString & "</font><br><font size=""5"">Start Time: " & strStarttime(0) & " - End Time:" & strEndtime(0) & " - Elapsed Time:" & ElapsedTime & "</font></b>"
         FullPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\LorlaLor" & FullPath
         Dim Writer As New IO.StreamWriter(FullPath)
         Try
             ' strData and every list item are inserted into the HTML as they are, so any markup
             ' they contain is rendered.
-            FilePath = FilePath & "<br><br>" & strData
-            FilePath = FilePath & "<br><br><b><font size=""4"" >ALL PROBLEMS</font></b>"
+            ReportHtml = ReportHtml & "<br><br>" & strData
+            ReportHtml = ReportHtml & "<br><br><b><font size=""4"" >ALL PROBLEMS</font></b>"
             For Each i In SessionProblems
-                FilePath &= "<br>" & i
+                ReportHtml &= "<br>" & i
             Next
-            FilePath = FilePath & "<br><br><b><font size=""4"">CORRECT PROBLEMS</font></b>"
+            ReportHtml = ReportHtml & "<br><br><b><font size=""4"">CORRECT PROBLEMS</font></b>"
             For Each j In ResponseArrayCorrect
-                FilePath &= "<br>" & j
+                ReportHtml &= "<br>" & j
             Next
-            FilePath = FilePath & "<br><br><b><font size=""4"">INCORRECT PROBLEMS</font></b>"
+            ReportHtml = ReportHtml & "<br><br><b><font size=""4"">INCORRECT PROBLEMS</font></b>"
             For Each k In ResponseArrayIncorrect
-                FilePath &= "<br>" & k
+                ReportHtml &= "<br>" & k
             Next
-            FilePath = FilePath & "<br></html>"
+            ReportHtml = ReportHtml & "<br></html>"
             'note that the file is being closed. This pretty important as it also flushes the buffer
             'of the stream writer.
-            Writer.Write(FilePath)
+            Writer.Write(ReportHtml)
             Writer.Close()
             SessionProblems.Clear()
             ResponseArrayCorrect.Clear()
@@ -278,7 +275,6 @@ Module modPublic
         'number. Typically using one generator continually through a forloop
         'can create 'number trends due to pattern throw offs if forloops are 
         'too fast.
-        Dim RandomNumber1 As Integer = 0
         ' The first generator is seeded from the current millisecond (0 to 999), and the second
         ' generator is seeded from the first one's output.
         Dim Randomer1 As New Random(Now.Millisecond)
@@ -290,8 +286,7 @@ Module modPublic
             MinNumber = MaxNumber
             MaxNumber = TempNumber
         End If
-        RandomNumber1 = Randomer2.Next(MinNumber, MaxNumber)
-        Return RandomNumber1
+        Return Randomer2.Next(MinNumber, MaxNumber)
     End Function
 #End Region
 
@@ -360,9 +355,9 @@ Module modPublic
                 ' Passing -1 for both sizes asks Windows to trim the working set. Every process
                 ' named LorlaLor is trimmed too, not only this one.
                 SetProcessWorkingSetSize(System.Diagnostics.Process.GetCurrentProcess.Handle, -1, -1)
-                Dim processName() As Process = Process.GetProcessesByName("LorlaLor")
+                Dim Processes() As Process = Process.GetProcessesByName("LorlaLor")
 
-                For Each pName As Process In processName
+                For Each pName As Process In Processes
                     SetProcessWorkingSetSize(pName.Handle, -1, -1)
                 Next
             End If

@@ -53,7 +53,7 @@ Module modSound
             ' track repeat. A track already in the slot is stopped first. If the constructor fails,
             ' for example because the file is missing, the slot stays empty and the error is shown.
             EndMusic0()
-            MusicObject0 = New Audio(SoundFilePath, True) : AddHandler MusicObject0.Ending, AddressOf MusicEnds0 : MusicObject0.Volume = CInt(Volume)
+            MusicObject0 = New Audio(SoundFilePath, True) : AddHandler MusicObject0.Ending, AddressOf MusicEnds0 : MusicObject0.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -63,7 +63,7 @@ Module modSound
         Try
             ' Rewinding the same object to the start keeps it looping without creating a new Audio
             ' instance on every pass.
-            MusicObject0.CurrentPosition = CDbl(0)
+            MusicObject0.CurrentPosition = 0
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -147,7 +147,7 @@ Module modSound
         Dim exp As Exception
         Try
             EndMusic3()
-            MusicObject3 = New Audio(SoundFilePath, True) : AddHandler MusicObject3.Ending, AddressOf MusicEnds3 : MusicObject3.Volume = CInt(Volume)
+            MusicObject3 = New Audio(SoundFilePath, True) : AddHandler MusicObject3.Ending, AddressOf MusicEnds3 : MusicObject3.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -156,7 +156,7 @@ Module modSound
     Public Sub MusicEnds3(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exp As Exception
         Try
-            MusicObject3.CurrentPosition = CDbl(0)
+            MusicObject3.CurrentPosition = 0
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -177,7 +177,7 @@ Module modSound
         Dim exp As Exception
         Try
             EndMusic4()
-            MusicObject4 = New Audio(SoundFilePath, True) : AddHandler MusicObject4.Ending, AddressOf MusicEnds4 : MusicObject4.Volume = CInt(Volume)
+            MusicObject4 = New Audio(SoundFilePath, True) : AddHandler MusicObject4.Ending, AddressOf MusicEnds4 : MusicObject4.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -186,7 +186,7 @@ Module modSound
     Public Sub MusicEnds4(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exp As Exception
         Try
-            MusicObject4.CurrentPosition = CDbl(0)
+            MusicObject4.CurrentPosition = 0
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -208,7 +208,7 @@ Module modSound
         Dim exp As Exception
         Try
             EndMusic5()
-            MusicObject5 = New Audio(SoundFilePath, True) : AddHandler MusicObject5.Ending, AddressOf MusicEnds5 : MusicObject5.Volume = CInt(Volume)
+            MusicObject5 = New Audio(SoundFilePath, True) : AddHandler MusicObject5.Ending, AddressOf MusicEnds5 : MusicObject5.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -217,7 +217,7 @@ Module modSound
     Public Sub MusicEnds5(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exc As Exception
         Try
-            MusicObject5.CurrentPosition = CDbl(0)
+            MusicObject5.CurrentPosition = 0
         Catch exc
             MessageBox.Show(exc.Message)
         End Try
@@ -239,7 +239,7 @@ Module modSound
         Dim exp As Exception
         Try
             EndMusic6()
-            MusicObject6 = New Audio(SoundFilePath, True) : AddHandler MusicObject6.Ending, AddressOf MusicEnds6 : MusicObject6.Volume = CInt(Volume)
+            MusicObject6 = New Audio(SoundFilePath, True) : AddHandler MusicObject6.Ending, AddressOf MusicEnds6 : MusicObject6.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -247,7 +247,7 @@ Module modSound
     Public Sub MusicEnds6(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exp As Exception
         Try
-            MusicObject6.CurrentPosition = CDbl(0)
+            MusicObject6.CurrentPosition = 0
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -271,7 +271,7 @@ Module modSound
         Dim exp As Exception
         Try
             EndAmbience0()
-            AmbienceObject0 = New Audio(SoundFilePath, True) : AddHandler AmbienceObject0.Ending, AddressOf AmbienceEnds0 : AmbienceObject0.Volume = CInt(Volume)
+            AmbienceObject0 = New Audio(SoundFilePath, True) : AddHandler AmbienceObject0.Ending, AddressOf AmbienceEnds0 : AmbienceObject0.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -279,7 +279,7 @@ Module modSound
     Public Sub AmbienceEnds0(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exp As Exception
         Try
-            AmbienceObject0.CurrentPosition = CDbl(0)
+            AmbienceObject0.CurrentPosition = 0
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -300,7 +300,7 @@ Module modSound
         Dim exp As Exception
         Try
             EndAmbience1()
-            AmbienceObject1 = New Audio(SoundFilePath, True) : AddHandler AmbienceObject1.Ending, AddressOf AmbienceEnds1 : AmbienceObject1.Volume = CInt(Volume)
+            AmbienceObject1 = New Audio(SoundFilePath, True) : AddHandler AmbienceObject1.Ending, AddressOf AmbienceEnds1 : AmbienceObject1.Volume = Volume
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -309,7 +309,7 @@ Module modSound
     Public Sub AmbienceEnds1(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim exp As Exception
         Try
-            AmbienceObject1.CurrentPosition = CDbl(0)
+            AmbienceObject1.CurrentPosition = 0
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
