@@ -32,7 +32,7 @@ Public Class frmArcadeFactPractice
     Dim Fading As Short = 0
     Dim StageTrackerForInfo As Short = 0
     Dim SecondsPassed As Int32 = 0
-    Dim FatCat As Int32 = 0
+    Dim ProblemsChecked As Int32 = 0
 
 
     Private Sub frmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -104,7 +104,7 @@ Public Class frmArcadeFactPractice
             HighRange = System.Convert.ToInt32(Input2.Text) + 1
             Try
                 Select Case MyMathType
-                    Case 1
+                    Case MathType.Addition
                         If CtlCheckBoxProbs1.Addition = True Then
                             lblProblemType.Text = "+"
                             Value1.Text = RandomNumber(HighRange, LowRange)
@@ -125,7 +125,7 @@ Public Class frmArcadeFactPractice
                             ' not only once per problem.
                             Continue Do
                         End If
-                    Case 2
+                    Case MathType.Subtraction
                         If CtlCheckBoxProbs1.Subtraction = True Then
                             lblProblemType.Text = "-"
                             Numbers = 2
@@ -148,7 +148,7 @@ Public Class frmArcadeFactPractice
                         Else
                             Continue Do
                         End If
-                    Case 3
+                    Case MathType.Multiplication
                         If CtlCheckBoxProbs1.Multiplication = True Then
                             lblProblemType.Text = "x"
                             Value1.Text = RandomNumber(HighRange, LowRange)
@@ -184,7 +184,7 @@ Public Class frmArcadeFactPractice
         TotalAnswers += 1
         'Add the completed fact to the QuestionArray for record keeping
         QuestionArray.Add(Value2.Text & lblProblemType.Text & Value1.Text & "=" & txtAnswer.Text)
-        FatCat += 1
+        ProblemsChecked += 1
 
         Try
             'Add the completed task and the answer given to the SessionProblems array for record keeping

@@ -138,7 +138,7 @@ Public Class frmArcadeTestChallenge
                 ' Difficulty 0 forces addition and gives only 1 or 2 clues per stage. Any
                 ' difficulty above 2 falls into Case Else.
                 Case 0
-                MyMathType = 1
+                MyMathType = MathType.Addition
                     CluesPerStageRoads = RandomNumber(2, 1)
                     CluesPerStage1 = RandomNumber(2, 1)
                     CluesPerStage2 = RandomNumber(2, 1)
@@ -487,7 +487,7 @@ Public Class frmArcadeTestChallenge
         Select Case DifficultyLevel
 
             Case 0
-                MyMathType = 1
+                MyMathType = MathType.Addition
 
             Case 1 'level 1
                 MyMathType = RandomNumber(3, 1)
@@ -512,7 +512,7 @@ Public Class frmArcadeTestChallenge
             'Build each level - defining part...etc
             Select Case MyMathType
 
-                Case 1
+                Case MathType.Addition
                     lblProblemType.Text = "+"
                     Select Case DifficultyLevel
 
@@ -611,7 +611,7 @@ Public Class frmArcadeTestChallenge
                     Exit Select
 
 
-                Case 2 'Subtraction
+                Case MathType.Subtraction
                     lblProblemType.Text = "-"
                     CurrentLevelToUse = 2
                     Value3.Visible = False
@@ -645,7 +645,7 @@ Public Class frmArcadeTestChallenge
                     Exit Select
 
 
-                Case 3 'multiplication
+                Case MathType.Multiplication
                     lblProblemType.Text = "x"
                     CurrentLevelToUse = 2
                     Value3.Visible = False
@@ -679,13 +679,13 @@ Public Class frmArcadeTestChallenge
 
                     Exit Select
 
-                Case 4 'division
+                Case MathType.Division
 
 
 
-                Case 5 'square
+                Case MathType.Geometry 'square
 
-                Case 6  'exponents
+                Case MathType.Algebra 'exponents
 
             End Select
 

@@ -38,7 +38,7 @@ Public Class frmArcadeTimedChallenge
 #End Region
 
     Dim SecondsPassed As Integer = Nothing
-    Dim FatCat As Integer = Nothing
+    Dim ProblemsChecked As Integer = Nothing
 
     Private Sub frmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'Check that form is in use
@@ -159,7 +159,7 @@ Public Class frmArcadeTimedChallenge
         ProblemInSession = True
         Me.Invalidate()
 
-        Dim p As Integer = 2
+        Dim NumbersTemp As Integer = 2
         Dim i As Integer = Nothing
 
         ' The type is redrawn until it matches a box the learner ticked. Continue Do retries, and
@@ -173,7 +173,7 @@ Public Class frmArcadeTimedChallenge
 
             Try
                 Select Case MyMathType
-                    Case 1 'Addition
+                    Case MathType.Addition
                         If CtlCheckBoxProbs1.Addition = True Then
                             lblProblemType.Text = "+"
                             Value1.Text = RandomNumber(HighRange, LowRange)
@@ -196,11 +196,11 @@ Public Class frmArcadeTimedChallenge
                             Continue Do
                         End If
 
-                    Case 2 'Subtraction
+                    Case MathType.Subtraction
                         If CtlCheckBoxProbs1.Subtraction = True Then
                             lblProblemType.Text = "-"
 
-                            p = 2
+                            NumbersTemp = 2
 
                             Value1.Text = RandomNumber(HighRange, LowRange)
                             Threading.Thread.Sleep(100)
@@ -222,7 +222,7 @@ Public Class frmArcadeTimedChallenge
                             Continue Do
                         End If
 
-                    Case 3 'Multiplication
+                    Case MathType.Multiplication
                         If CtlCheckBoxProbs1.Multiplication = True Then
                             lblProblemType.Text = "x"
                             Value1.Text = RandomNumber(HighRange, LowRange)
@@ -233,7 +233,7 @@ Public Class frmArcadeTimedChallenge
                             Continue Do
                         End If
 
-                    Case 4 'Division
+                    Case MathType.Division
                 End Select
                 'Catch any issues here
             Catch ex As Exception
@@ -245,7 +245,7 @@ Public Class frmArcadeTimedChallenge
                 PanelProblem.Visible = True
                 Me.Invalidate(True)
                 txtAnswer.Select()
-                Numbers = p
+                Numbers = NumbersTemp
 
             End Try
             Exit Do
@@ -267,7 +267,7 @@ Public Class frmArcadeTimedChallenge
         QuestionArray.Add(Value2.Text & lblProblemType.Text & Value1.Text & "=" & txtAnswer.Text)
 
         'Record problem as second-layer in the report array
-        FatCat = FatCat + 1
+        ProblemsChecked = ProblemsChecked + 1
 
         Try
             ' Every checked problem is logged here before it is judged, so SessionProblems holds

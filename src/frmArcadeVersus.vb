@@ -117,7 +117,7 @@ Public Class frmArcadeVersus
         Dim Check As Integer
         Try
             Select Case MyMathType
-                Case 1 '                           Addition
+                Case MathType.Addition
                     Me.lblProblemType.Text = "+"
                     Me.Value1.Text = RandomNumber(HighRange, LowRange) '        First value.
 
@@ -135,7 +135,7 @@ Public Class frmArcadeVersus
                     End If
 
                     Me.ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) + Convert.ToInt64(Me.Value1.Text)
-                Case 2 '                           Subtraction
+                Case MathType.Subtraction
                     Me.lblProblemType.Text = "-"
                     NumbersTemp = 2
                     Me.Value1.Text = RandomNumber(HighRange, LowRange) '        First value.
@@ -162,7 +162,7 @@ Public Class frmArcadeVersus
 
                     Me.ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) - Convert.ToInt64(Me.Value1.Text)
 
-                Case 3 '                           Multiplication
+                Case MathType.Multiplication
                     Me.lblProblemType.Text = "x"
                     Me.Value1.Text = RandomNumber(HighRange, LowRange) '        First Value.
 
@@ -206,7 +206,7 @@ Public Class frmArcadeVersus
         Dim Check As Integer
         Try
             Select Case MyMathType
-                Case 1 '                           Addition
+                Case MathType.Addition
                     Me.lblProblemType2.Text = "+"
                     Me.Value1a.Text = RandomNumber(HighRange, LowRange) '        First value.
 
@@ -224,7 +224,7 @@ Public Class frmArcadeVersus
                     End If
 
                     Me.ExpectedAnswer2 = Convert.ToInt64(Me.Value2a.Text) + Convert.ToInt64(Me.Value1a.Text)
-                Case 2 '                           Subtraction
+                Case MathType.Subtraction
                     Me.lblProblemType2.Text = "-"
                     NumbersTemp = 2
                     Me.Value1a.Text = RandomNumber(HighRange, LowRange) '        First value.
@@ -245,7 +245,7 @@ Public Class frmArcadeVersus
 
                     Me.ExpectedAnswer2 = Convert.ToInt64(Me.Value2a.Text) - Convert.ToInt64(Me.Value1a.Text)
 
-                Case 3 '                           Multiplication
+                Case MathType.Multiplication
                     Me.lblProblemType2.Text = "x"
                     Me.Value1a.Text = RandomNumber(HighRange, LowRange) '        First Value.
 
@@ -534,17 +534,17 @@ Public Class frmArcadeVersus
             Me.MyMathType = RandomNumber(4, 1)
 
             Select Case MyMathType
-                Case 1 'MATH_ADDITION
+                Case MathType.Addition
                     If Me.CtlCheckBoxProbs1.Addition = False Then
                         Continue Do
                     End If
 
-                Case 2 'MATH_SUBTRACTION
+                Case MathType.Subtraction
                     If Me.CtlCheckBoxProbs1.Subtraction = False Then
                         Continue Do
                     End If
 
-                Case 3 'MATH_MULTIPLICATION 
+                Case MathType.Multiplication
                     If Me.CtlCheckBoxProbs1.Multiplication = False Then
                         Continue Do
                     End If

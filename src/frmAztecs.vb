@@ -97,7 +97,7 @@ Public Class frmAztecs
         ' levels draw larger counts.
         Select Case MyDifficulty
             Case 0
-                MyMathType = 1
+                MyMathType = MathType.Addition
                 CluesPerStageRoads = RandomNumber(20, 5)
                 CluesPerStage1 = RandomNumber(15, 5)
                 CluesPerStage2 = RandomNumber(15, 5)
@@ -118,7 +118,7 @@ Public Class frmAztecs
             ' This gives one or two clues per stage and then sets MyDifficulty to 0, so its
             ' problems follow the level 0 rules.
             Case 1982
-                MyMathType = 1
+                MyMathType = MathType.Addition
                 CluesPerStageRoads = RandomNumber(2, 1)
                 CluesPerStage1 = RandomNumber(2, 1)
                 CluesPerStage2 = RandomNumber(2, 1)
@@ -517,7 +517,7 @@ Public Class frmAztecs
         Dim Numbers As Int32 = RandomNumber(4, 2) 'How many numbers will be used for the math problem.
         Select Case DifficultyLevel
             Case 0
-                MyMathType = 1
+                MyMathType = MathType.Addition
             Case 1
                 MyMathType = RandomNumber(3, 1) ' Case (1 = Addition, two, 2 = Subtraction, two, 3 = Multiplication two)
             Case 2
@@ -534,7 +534,7 @@ Public Class frmAztecs
             Select Case MyMathType
 
 
-                Case 1 'ADDITION
+                Case MathType.Addition
                     lblProblemType.Text = "+" ' Sets the mathematical sign
                     Select Case DifficultyLevel
                         Case 0
@@ -622,7 +622,7 @@ Public Class frmAztecs
                         Case 4
                     End Select
 
-                Case 2
+                Case MathType.Subtraction
                     lblProblemType.Text = "-"
                     Numbers = 2
                     Me.Value3.Visible = False
@@ -659,7 +659,7 @@ Public Class frmAztecs
                     ' is upper minus lower.
                     ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) - Convert.ToInt64(Me.Value1.Text)
 
-                Case 3
+                Case MathType.Multiplication
                     lblProblemType.Text = "x"
                     Numbers = 2
                     Me.Value3.Visible = False
@@ -685,10 +685,10 @@ Public Class frmAztecs
                     LowRange = 1
                     ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) * Convert.ToInt64(Me.Value1.Text)
 
-                Case 4
-                Case 5
+                Case MathType.Division
+                Case MathType.Geometry
 
-                Case 6
+                Case MathType.Algebra
 
             End Select
         Catch ex As Exception

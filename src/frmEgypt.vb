@@ -89,7 +89,7 @@ Public Class frmEgypt
 
         Select Case MyDifficulty
             Case 0
-                Me.MyMathType = 1
+                Me.MyMathType = MathType.Addition
                 Me.CluesPerStageRoads = RandomNumber(20, 5)
                 Me.CluesPerStage1 = RandomNumber(15, 5)
                 Me.CluesPerStage2 = RandomNumber(15, 5)
@@ -108,7 +108,7 @@ Public Class frmEgypt
                 Me.CluesPerStage3 = RandomNumber(25, 15)
                 Me.CluesPerStage4 = RandomNumber(25, 15)
             Case 1982
-                Me.MyMathType = 1
+                Me.MyMathType = MathType.Addition
                 Me.CluesPerStageRoads = RandomNumber(2, 1)
                 Me.CluesPerStage1 = RandomNumber(2, 1)
                 Me.CluesPerStage2 = RandomNumber(2, 1)
@@ -529,7 +529,7 @@ Public Class frmEgypt
         ' the bounds shown.
         Select Case DifficultyLevel
             Case 0
-                Me.MyMathType = 1
+                Me.MyMathType = MathType.Addition
             Case 1
                 Me.MyMathType = RandomNumber(3, 1)
             Case 2
@@ -546,7 +546,7 @@ Public Class frmEgypt
         Try
             Select Case Me.MyMathType
 
-                Case 1 'Addition
+                Case MathType.Addition
                     Me.lblProblemType.Text = "+"
                     Select Case DifficultyLevel
 
@@ -650,7 +650,7 @@ Public Class frmEgypt
 
                     End Select
 
-                Case 2 'Subtraction
+                Case MathType.Subtraction
                     Me.lblProblemType.Text = "-"
                     Numbers = 2
                     Me.Value3.Visible = False
@@ -686,7 +686,7 @@ Public Class frmEgypt
                     End If
                     Me.ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) - Convert.ToInt64(Me.Value1.Text)
 
-                Case 3 'multiplication
+                Case MathType.Multiplication
                     Me.lblProblemType.Text = "x"
                     Numbers = 2
                     Me.Value3.Visible = False
@@ -714,11 +714,11 @@ Public Class frmEgypt
                     Me.LowRange = 1
                     Me.ExpectedAnswer = Convert.ToInt64(Me.Value2.Text) * Convert.ToInt64(Me.Value1.Text)
 
-                Case 4
+                Case MathType.Division
 
-                Case 5
+                Case MathType.Geometry
 
-                Case 6
+                Case MathType.Algebra
             End Select
         Catch ex As Exception
             MessageBox.Show("ctlVerticalMathProblem : Public Sub New(ByRef " & Type.ToString & " As Int16, ByRef " & DifficultyLevel.ToString & " As Int16) : [ " & ex.Message & " ]")
